@@ -24,6 +24,26 @@ Partial Public Class main
 
         Return strKey
     End Function
+    ''' <summary>
+    ''' The small icon shown for a path: a file's associated icon, or a folder drawn closed.
+    ''' </summary>
+    Public Function GetShellIconAsImage(ByVal argPath As String) As Image
+        Return GetShellSmallIcon(argPath, False)
+    End Function
+    Public Function GetShellOpenIconAsImage(ByVal argPath As String) As Image
+        Return GetShellSmallIcon(argPath, True)
+    End Function
+    Private Function GetShellSmallIcon(ByVal argPath As String, ByVal open As Boolean) As Image
+        If File.Exists(argPath) Then Return New Bitmap(Icon.ExtractAssociatedIcon(argPath).ToBitmap, 16, 16)
+        Dim img As New Bitmap(16, 16)
+        Using g As Graphics = Graphics.FromImage(img)
+            g.FillRectangle(Brushes.DarkGoldenrod, 1, 2, 6, 3)
+            g.FillRectangle(Brushes.Goldenrod, 1, 4, 14, 10)
+            ' The open folder shows its front lifted away from the back.
+            If open Then g.FillPolygon(Brushes.Khaki, New Point() {New Point(4, 7), New Point(15, 7), New Point(13, 14), New Point(1, 14)})
+        End Using
+        Return img
+    End Function
     Public Function GetAssociatedProgram(ByVal FileExtension As String) As String
         Dim regKeyAppRoot As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot
         Dim regKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.ClassesRoot

@@ -16,7 +16,7 @@ Partial Public Class main
         Label40.Text = GetBody()
 
         'Disables the web browser and sends the link label to the back
-        WebBrowser7.Enabled = False
+        DirectCast(WebBrowser7, Control).Enabled = False
         LinkLabel3.SendToBack()
 
         'Starts the clipboard viewer
