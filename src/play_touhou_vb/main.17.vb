@@ -538,17 +538,17 @@ Partial Public Class main
             ' The page is loaded only when the current address is off that site, so pages opened
             ' within the site survive switching tabs. Url.ToString needs the browser to already
             ' hold a Url, and with none this line throws.
-            If WebBrowser2.Url.ToString.Contains("gensokyo.org") = False Then WebBrowser2.Navigate("http://replays.gensokyo.org")
+            If Convert.ToString(WebBrowser2.Url).Contains("gensokyo.org") = False Then WebBrowser2.Navigate("http://replays.gensokyo.org")
         End If
 
         If TabControl1.SelectedTab Is TabPage7 And TabControl2.SelectedTab Is TabPage9 Then
             WebBrowser3.Focus()
-            If WebBrowser3.Url.ToString.Contains("royalflare.net") = False Then WebBrowser3.Navigate("http://replay.royalflare.net/")
+            If Convert.ToString(WebBrowser3.Url).Contains("royalflare.net") = False Then WebBrowser3.Navigate("http://replay.royalflare.net/")
         End If
 
         If TabControl1.SelectedTab Is TabPage7 And TabControl2.SelectedTab Is TabPage10 Then
             WebBrowser4.Focus()
-            If WebBrowser4.Url.ToString.Contains("appspot.com") = False Then WebBrowser4.Navigate("http://threplays.appspot.com/replays")
+            If Convert.ToString(WebBrowser4.Url).Contains("appspot.com") = False Then WebBrowser4.Navigate("http://threplays.appspot.com/replays")
         End If
 
         ' Unlike the replay tabs, this page is loaded again every time either tab control changes
