@@ -536,8 +536,8 @@ Partial Public Class main
         If TabControl1.SelectedTab Is TabPage7 And TabControl2.SelectedTab Is TabPage8 Then
             WebBrowser2.Focus()
             ' The page is loaded only when the current address is off that site, so pages opened
-            ' within the site survive switching tabs. Url.ToString needs the browser to already
-            ' hold a Url, and with none this line throws.
+            ' within the site survive switching tabs. A browser that holds no Url yet reads as an
+            ' empty address.
             If Convert.ToString(WebBrowser2.Url).Contains("gensokyo.org") = False Then WebBrowser2.Navigate("http://replays.gensokyo.org")
         End If
 
