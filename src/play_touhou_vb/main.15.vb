@@ -169,10 +169,7 @@ Partial Public Class main
                     End If
 
                     'create new shortcut link (with WshShell)
-                    Dim shellType As Type = Type.GetTypeFromCLSID(New Guid("72C24DD5-D70A-438B-8A42-98424B88AFB8"))
-                    ' The shell object is created from its COM class id and cast to the interop
-                    ' WshShell type.
-                    Dim shell As IWshRuntimeLibrary.WshShell = CType(Activator.CreateInstance(shellType), IWshRuntimeLibrary.WshShell)
+                    Dim shell As New IWshRuntimeLibrary.WshShell
                     Dim shortcut As IWshRuntimeLibrary.WshShortcut
 
                     ' The shortcut path is built from the selected node's Text alone. Choosing
@@ -437,8 +434,7 @@ Partial Public Class main
                     End If
 
                     'create new shortcut link (with WshShell)
-                    Dim shellType As Type = Type.GetTypeFromCLSID(New Guid("72C24DD5-D70A-438B-8A42-98424B88AFB8"))
-                    Dim shell As IWshRuntimeLibrary.WshShell = CType(Activator.CreateInstance(shellType), IWshRuntimeLibrary.WshShell)
+                    Dim shell As New IWshRuntimeLibrary.WshShell
                     Dim shortcut As IWshRuntimeLibrary.WshShortcut
 
                     ' Same shortcut naming as the browse button: the root gets .\th\fan\Name.lnk,

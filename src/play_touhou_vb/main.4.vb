@@ -23,10 +23,8 @@ Partial Public Class main
                 dialog.RestoreDirectory = True
                 dialog.Title = "Browsing for ULIL"
                 If dialog.ShowDialog() = DialogResult.OK Then
-                    ' Creates the Windows Script Host shell through COM from its class id. The
-                    ' shortcut file is written only when Save is called.
-                    Dim clsid As New Guid("72C24DD5-D70A-438B-8A42-98424B88AFB8")
-                    Dim shell As WshShell = CType(Activator.CreateInstance(Type.GetTypeFromCLSID(clsid)), WshShell)
+                    ' The shortcut file is written only when Save is called.
+                    Dim shell As New WshShell
                     Dim shortcut As WshShortcut = CType(shell.CreateShortcut(".\th\th145.lnk"), WshShortcut)
                     With shortcut
                         .TargetPath = dialog.FileName
