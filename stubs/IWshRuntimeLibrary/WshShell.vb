@@ -32,6 +32,7 @@ Namespace IWshRuntimeLibrary
         End Sub
 
         Public Sub Save()
+            ' The script itself needs the backslashes of Windows paths as slashes.
             Dim folderLine As String = ""
             If WorkingDirectory <> "" Then folderLine = "cd " & Quote(WorkingDirectory) & " || exit 1" & vbLf
             File.WriteAllText(link, "#!/bin/sh" & vbLf & TargetKey & TargetPath & vbLf & FolderKey & WorkingDirectory & vbLf &
@@ -40,7 +41,7 @@ Namespace IWshRuntimeLibrary
         End Sub
 
         Private Shared Function Quote(text As String) As String
-            Return "'" & text.Replace("'", "'\''") & "'"
+            Return "'" & text.Replace("\"c, "/"c).Replace("'", "'\''") & "'"
         End Function
 
         <DllImport("libc", SetLastError:=True)>
