@@ -17,7 +17,16 @@ Public Module Helpers
 
     Private Sub watcher_Tick(sender As Object, e As EventArgs) Handles watcher.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If form.GetType().Name <> "MessageBoxForm" OrElse answers.Count = 0 Then Continue For
+            If answers.Count = 0 Then Exit For
+            If form.Text.StartsWith("Browsing for") Then
+                ' A file dialog: the answer is the file to pick.
+                Messages.Add(form.Text)
+                Dim name As ComboBox = AllControls(form).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                name.Text = answers.Dequeue()
+                AllControls(form).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                Continue For
+            End If
+            If form.GetType().Name <> "MessageBoxForm" Then Continue For
             Messages.Add(CStr(form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)))
             Dim wanted As String = answers.Dequeue()
             For Each button In form.Controls.OfType(Of Button)()
@@ -26,6 +35,10 @@ Public Module Helpers
         Next
         If answers.Count = 0 Then watcher.Stop()
     End Sub
+
+    Private Function AllControls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
 
     ''' <summary>A stand-in game: a script that records its name and the folder it ran in.</summary>
     Public Function MakeGame(folder As String, name As String) As String

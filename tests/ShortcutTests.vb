@@ -21,4 +21,27 @@ Public Class ShortcutTests
         Press(form.btnMoF)
         Assert.That(Ran(), [Is].EqualTo({"th10.exe|" & Path.GetDirectoryName(game)}))
     End Sub
+
+    <Test>
+    Public Sub AGameWithoutShortcutAsksBrowsesSavesAndOffersToRun()
+        Dim game As String = MakeGame("eosd", "th06.exe")
+        Dim form = Launcher.Show()
+        Answer("Yes", game, "Yes")
+        Press(form.btnEoSD)
+        Assert.That(Messages, [Is].EqualTo({"Game not found, create shortcut?", "Browsing for EoSD", "Shortcut created. Run Embodiment of Scarlet Devil?"}))
+        Assert.That(form.GetTargetPath(".\th\th06.lnk"), [Is].EqualTo(game))
+        Assert.That(Ran(), [Is].EqualTo({"th06.exe|" & Path.GetDirectoryName(game)}))
+    End Sub
+
+    <Test>
+    Public Sub BrowseFillsTheBoxAndADroppedFileToo()
+        Dim game As String = MakeGame("pcb", "th07.exe")
+        Dim form = Launcher.Show()
+        Answer(game)
+        Press(form.btnPCBbrowse)
+        Assert.That(form.txtPCB.Text, [Is].EqualTo(game))
+        Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {game}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.txtIN, {drop})
+        Assert.That(form.txtIN.Text, [Is].EqualTo(game))
+    End Sub
 End Class
