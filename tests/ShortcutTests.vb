@@ -23,6 +23,29 @@ Public Class ShortcutTests
     End Sub
 
     <Test>
+    Public Sub WithFilePathsOnTheNextStartFillsTheBoxesFromTheShortcuts()
+        Dim game As String = MakeGame("ufo", "th12.exe")
+        Dim form = Launcher.Show()
+        form.txtUFO.Text = game
+        Press(form.btnShortcut)
+        form.chkFilePath.Checked = True
+        Launcher.Close()
+        Assert.That(Launcher.Show().txtUFO.Text, [Is].EqualTo(game))
+    End Sub
+
+    <Test>
+    Public Sub AutoCloseEndsTheLauncherAfterALaunch()
+        Dim game As String = MakeGame("mof", "th10.exe")
+        Dim form = Launcher.Show()
+        form.txtMoF.Text = game
+        Press(form.btnShortcut)
+        Dim run As Process = Process.Start("mono", """" & GetType(AutoCloseRun).Assembly.Location & """ """ & Launcher.Folder & """")
+        Assert.That(run.WaitForExit(60000), "the launcher did not end")
+        Assert.That(run.ExitCode, [Is].EqualTo(0))
+        Assert.That(Ran(), [Is].EqualTo({"th10.exe|" & Path.GetDirectoryName(game)}))
+    End Sub
+
+    <Test>
     Public Sub AGameWithoutShortcutAsksBrowsesSavesAndOffersToRun()
         Dim game As String = MakeGame("eosd", "th06.exe")
         Dim form = Launcher.Show()
