@@ -67,4 +67,16 @@ Public Class ShortcutTests
         GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.txtIN, {drop})
         Assert.That(form.txtIN.Text, [Is].EqualTo(game))
     End Sub
+
+    <Test>
+    Public Sub OpenThFolderHandsItToExplorer()
+        Dim form = Launcher.Show()
+        Press(form.btnFolder)
+        Dim log As String = InFolder("explorer.log")
+        Dim until As Date = Now.AddSeconds(5)
+        While Not File.Exists(log) AndAlso Now < until
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.That(File.ReadAllText(log).Trim(), [Is].EqualTo(".\th\"))
+    End Sub
 End Class

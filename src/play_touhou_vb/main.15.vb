@@ -502,8 +502,9 @@ Partial Public Class main
 
     Private Sub btnFolder_Click(sender As System.Object, e As System.EventArgs) Handles btnFolder.Click
         If Directory.Exists(".\th\") Then
-            ' The relative path opens the th folder under the launcher's current directory.
-            Process.Start("explorer.exe", ".\th\")
+            ' The relative path opens the th folder under the launcher's current directory. Quoted,
+            ' with the last backslash doubled, both Windows and Mono read the argument as .\th\
+            Process.Start("explorer.exe", """.\th\\""")
         Else : MsgBox("Folder not found, restart program", MsgBoxStyle.Information)
         End If
     End Sub
