@@ -90,6 +90,12 @@ Public Module Helpers
         button.PerformClick()
     End Sub
 
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On method.</summary>
+    Public Sub Raise(target As Object, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {args})
+        Application.DoEvents()
+    End Sub
+
     Public Function InFolder(ParamArray parts As String()) As String
         Return Path.Combine({Launcher.Folder}.Concat(parts).ToArray())
     End Function
