@@ -1,0 +1,1 @@
+T10R replay placeholder

@@ -1,0 +1,1 @@
+T11R replay placeholder

@@ -1,0 +1,1 @@
+T125 replay placeholder
