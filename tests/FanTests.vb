@@ -56,6 +56,9 @@ Public Class FanTests
         Raise(form.ListView1, "OnDoubleClick", EventArgs.Empty)
         Assert.That(Ran(), [Is].EqualTo({"cave.exe|" & Path.GetDirectoryName(game)}))
 
+        Open("fan")
+        Assert.That(Listed(), [Is].EqualTo({"shmups"}))
+        Open("shmups")
         Dim dropped As String = MakeGame("rain", "rain.exe")
         Raise(form.ListView1, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Assert.That(Listed(), [Is].EquivalentTo({"cave", "rain"}))
