@@ -170,5 +170,9 @@ Public Class FanTests
         Assert.That(folder.DropDownItems(0).Text, [Is].EqualTo("cave"))
         entries.First(Function(i) i.Text = "rain").PerformClick()
         Assert.That(Ran(), [Is].EqualTo({"rain.exe|" & InFolder("games", "rain")}))
+        ' Its random entry picks from the whole fan folder, subfolders included.
+        Answer("Yes")
+        form.RandomGameToolStripMenuItem1.PerformClick()
+        Assert.That(Ran(2)(1), [Is].EqualTo("rain.exe|" & InFolder("games", "rain")).Or.EqualTo("cave.exe|" & InFolder("games", "cave")))
     End Sub
 End Class
