@@ -25,7 +25,7 @@ Partial Public Class main
         Return strKey
     End Function
     ''' <summary>
-    ''' The small icon shown for a path: a file's associated icon, or a folder drawn closed.
+    ''' The small icon shown for a path: a file's associated icon, or a folder, drawn closed or open.
     ''' </summary>
     Public Function GetShellIconAsImage(ByVal argPath As String) As Image
         Return GetShellSmallIcon(argPath, False)

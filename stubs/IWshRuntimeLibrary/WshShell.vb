@@ -32,7 +32,6 @@ Namespace IWshRuntimeLibrary
         End Sub
 
         Public Sub Save()
-            ' The script itself needs the backslashes of Windows paths as slashes.
             Dim folderLine As String = ""
             If WorkingDirectory <> "" Then folderLine = "cd " & Quote(WorkingDirectory) & " || exit 1" & vbLf
             File.WriteAllText(link, "#!/bin/sh" & vbLf & TargetKey & TargetPath & vbLf & FolderKey & WorkingDirectory & vbLf &
@@ -40,6 +39,7 @@ Namespace IWshRuntimeLibrary
             chmod(Path.GetFullPath(link).Replace("\"c, "/"c), &O755)
         End Sub
 
+        ''' <summary>A path quoted for the script, its Windows backslashes as slashes.</summary>
         Private Shared Function Quote(text As String) As String
             Return "'" & text.Replace("\"c, "/"c).Replace("'", "'\''") & "'"
         End Function
