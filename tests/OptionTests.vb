@@ -102,6 +102,8 @@ Public Class OptionTests
             red.SetPixel(0, 0, Color.Red)
             red.Save(InFolder("th", "th10.png"))
         End Using
+        ' The handler reads the option saved before this change, so the pictures come with the
+        ' next change after it was saved as checked.
         form.chkCstmImg.Checked = True
         form.chkCstmImg.Checked = False
         form.chkCstmImg.Checked = True
