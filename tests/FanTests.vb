@@ -47,10 +47,12 @@ Public Class FanTests
     Public Sub AddListsTheShortcutShowsItsTargetAndRunsIt()
         Dim game As String = MakeGame("cave", "cave.exe")
         Open("shmups")
+        form.DetailsToolStripMenuItem.PerformClick()
         Answer(game)
         Press(form.btnFanAdd)
         Assert.That(File.Exists(InFolder("th", "fan", "shmups", "cave.lnk")))
         Assert.That(Listed(), [Is].EqualTo({"cave"}))
+        Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
         form.ListView1.Items(0).Selected = True
         Assert.That(form.Label19.Text, [Is].EqualTo(game))
         Raise(form.ListView1, "OnDoubleClick", EventArgs.Empty)
@@ -62,6 +64,7 @@ Public Class FanTests
         Dim dropped As String = MakeGame("rain", "rain.exe")
         Raise(form.ListView1, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
         Assert.That(Listed(), [Is].EquivalentTo({"cave", "rain"}))
+        Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
     End Sub
 
     <Test>
@@ -93,6 +96,7 @@ Public Class FanTests
         Answer("Yes")
         form.DeleteToolStripMenuItem.PerformClick()
         Assert.That(Listed(), [Is].EqualTo({"cave"}))
+        Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
         Assert.That(File.Exists(InFolder("games", "rain", "rain.exe")))
 
         form.ListView1.Items(0).Selected = True
@@ -105,6 +109,7 @@ Public Class FanTests
         dialog.btnOK.PerformClick()
         Assert.That(File.Exists(InFolder("th", "fan", "shmups", "Cave Story.lnk")))
         Assert.That(Listed(), [Is].EqualTo({"Cave Story"}))
+        Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
     End Sub
 
     <Test>

@@ -197,7 +197,7 @@ Partial Public Class main
                     shortcut = Nothing
                     shell = Nothing
 
-                    ListView1.Clear()
+                    ListView1.Items.Clear()
                     Dim Item As ListViewItem
                     Dim Value As System.Drawing.Icon
                     Dim s As TreeNode
@@ -332,7 +332,7 @@ Partial Public Class main
                     File.Delete(itm.SubItems(3).Text)
 
                     ' Reload
-                    ListView1.Clear()
+                    ListView1.Items.Clear()
                     Dim Item As ListViewItem
                     Dim Value As System.Drawing.Icon
                     Dim s As TreeNode
@@ -460,7 +460,7 @@ Partial Public Class main
 
                     ' The list is rebuilt after every dropped file, so after the last file it
                     ' shows everything in the folder.
-                    ListView1.Clear()
+                    ListView1.Items.Clear()
                     Dim Item As ListViewItem
                     Dim Value As System.Drawing.Icon
                     Dim s As TreeNode

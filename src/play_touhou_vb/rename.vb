@@ -32,7 +32,7 @@ Public Class rename
             'Make amendments to the file
             My.Computer.FileSystem.RenameFile(selected.SubItems(3).Text, txtRename.Text & ".lnk")
             'Update list
-            main.ListView1.Clear()
+            main.ListView1.Items.Clear()
             Dim tn As TreeNode = main.TreeView1.SelectedNode
             Dim dir As DirectoryInfo = DirectCast(tn.Tag, DirectoryInfo)
             Dim lvi As ListViewItem = Nothing
