@@ -7,6 +7,7 @@ Public Module AutoCloseRun
     Public Function Main(args As String()) As Integer
         Launcher.Folder = args(0)
         Environment.CurrentDirectory = args(0)
+        Global.My.MySettings.Default.updatecheck = CheckState.Unchecked
         Dim form = Launcher.Show()
         form.chkAutoClose.Checked = True
         Press(form.btnMoF)

@@ -68,8 +68,12 @@ Public Module Helpers
         Return IO.File.ReadAllLines(RunLog)
     End Function
 
-    ''' <summary>Removes the shortcuts, the games and their records of an earlier test.</summary>
+    ''' <summary>
+    ''' Removes the shortcuts, the games and their records of an earlier test, and turns the update check
+    ''' off, as a user who turned it off, so that the next start asks nothing.
+    ''' </summary>
     Public Sub Clean()
+        Global.My.MySettings.Default.updatecheck = CheckState.Unchecked
         For Each part As String In {"th", "games"}
             Dim full As String = Path.Combine(Launcher.Folder, part)
             If Directory.Exists(full) Then Directory.Delete(full, True)

@@ -148,9 +148,11 @@ Public Class OptionTests
     <Test>
     Public Sub AutoCloseUpdatesAndFilePathsAreKept()
         form.chkAutoClose.Checked = True
-        form.chkUpdateCheck.Checked = False
+        ' The setup turned the update check off; ticked again, the next start asks.
+        form.chkUpdateCheck.Checked = True
         form.chkFilePath.Checked = False
+        Answer("No", "OK")
         Restart()
-        Assert.That(form.chkAutoClose.Checked And Not form.chkUpdateCheck.Checked And Not form.chkFilePath.Checked)
+        Assert.That(form.chkAutoClose.Checked And form.chkUpdateCheck.Checked And Not form.chkFilePath.Checked)
     End Sub
 End Class

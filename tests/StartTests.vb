@@ -1,5 +1,10 @@
 <TestFixture>
 Public Class StartTests
+    <SetUp>
+    Public Sub Start()
+        Helpers.Clean()
+    End Sub
+
     <TearDown>
     Public Sub CloseForm()
         Launcher.Close()

@@ -30,15 +30,20 @@ Public Class WebTests
         End Try
     End Sub
 
-    <Test>
-    Public Sub UpdatePromptComparesTheTitleWith112()
+    ''' <summary>Ticks or unticks Check for updates and starts the launcher again, answering No and OK.</summary>
+    Private Sub RestartWithUpdateCheck(check As Boolean)
+        form.chkUpdateCheck.Checked = check
+        Launcher.Close()
         Answer("No", "OK")
-        form.TabControl1.TabIndex += 1
+        form = Launcher.Show()
+    End Sub
+
+    <Test>
+    Public Sub StartingAsksToUpdateUnlessTheCheckIsOff()
+        RestartWithUpdateCheck(True)
         Assert.That(Messages, [Is].EqualTo({"Update available! Version 1.13, would you like to update now?",
             "If you don't want these notifications, please turn off check for updates in the settings tab."}))
-        form.chkUpdateCheck.Checked = False
-        Answer("No", "OK")
-        form.TabControl1.TabIndex += 1
+        RestartWithUpdateCheck(False)
         Assert.That(Messages, [Is].Empty)
     End Sub
 
@@ -47,11 +52,8 @@ Public Class WebTests
         Dim original As String = File.ReadAllText(page)
         File.WriteAllText(page, "<html><body>moved</body></html>")
         Try
-            Launcher.Close()
-            form = Launcher.Show()
+            RestartWithUpdateCheck(True)
             Assert.That(form.Label40.Text, [Is].Empty)
-            Answer("No", "OK")
-            form.TabControl1.TabIndex += 1
             Assert.That(Messages, [Is].Empty)
         Finally
             File.WriteAllText(page, original)
