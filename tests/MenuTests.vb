@@ -18,9 +18,7 @@ Public Class MenuTests
     <TearDown>
     Public Sub CloseForm()
         Launcher.Close()
-        For Each setting In {"hrtp", "soew", "podd", "lls", "ms", "eosd", "pcb", "_in", "pofv", "mof", "sa", "ufo", "td", "ddc", "iamp", "swr", "soku", "hm", "stb", "ds", "gfw", "isc", "ulil", "lolk"}
-            Global.My.MySettings.Default(setting) = CheckState.Checked
-        Next
+        Global.My.MySettings.Default.Reset()
     End Sub
 
     <Test>

@@ -64,7 +64,7 @@ Public Class ShortcutTests
         Press(form.btnPCBbrowse)
         Assert.That(form.txtPCB.Text, [Is].EqualTo(game))
         Dim drop As New DragEventArgs(New DataObject(DataFormats.FileDrop, {game}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
-        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.txtIN, {drop})
+        Raise(form.txtIN, "OnDragDrop", drop)
         Assert.That(form.txtIN.Text, [Is].EqualTo(game))
     End Sub
 
