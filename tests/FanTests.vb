@@ -68,11 +68,47 @@ Public Class FanTests
     End Sub
 
     <Test>
-    Public Sub AddWithNoFolderSelectedAsksForOne()
+    Public Sub AddOrChangeAFolderWithNoneSelectedAsksForOne()
         form.TreeView1.SelectedNode = Nothing
-        Answer("OK")
+        Answer("OK", "OK", "OK")
         Press(form.btnFanAdd)
-        Assert.That(Messages, [Is].EqualTo({"Please select a folder on the left"}))
+        form.DeleteFolderToolStripMenuItem.PerformClick()
+        form.RenameFolderToolStripMenuItem.PerformClick()
+        Assert.That(Messages, [Is].EqualTo({"Please select a folder on the left", "Please select a folder on the left", "Please select a folder on the left"}))
+    End Sub
+
+    <Test>
+    Public Sub ANestedFolderTakesItsOwnGamesAndIsDeletedAlone()
+        Directory.CreateDirectory(InFolder("th", "fan", "shmups", "old"))
+        Launcher.Close()
+        form = Launcher.Show()
+        AddGame("old", "cave")
+        Assert.That(File.Exists(InFolder("th", "fan", "shmups", "old", "cave.lnk")))
+        Assert.That(Listed(), [Is].EqualTo({"cave"}))
+        Raise(form.ListView1, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {MakeGame("rain", "rain.exe")}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.That(File.Exists(InFolder("th", "fan", "shmups", "old", "rain.lnk")))
+        Answer("Yes")
+        form.RandomFangameToolStripMenuItem.PerformClick()
+        Assert.That(Messages.Single(), [Is].EqualTo("Play cave?").Or.EqualTo("Play rain?"))
+        Answer("Yes")
+        form.DeleteFolderToolStripMenuItem.PerformClick()
+        Assert.That(Directory.Exists(InFolder("th", "fan", "shmups", "old")), [Is].False)
+        Assert.That(All(form.TreeView1.Nodes).Select(Function(n) n.Text), [Is].EquivalentTo({"fan", "shmups"}))
+    End Sub
+
+    <Test>
+    Public Sub AShortcutWhoseGameWasMovedStaysListed()
+        AddGame("shmups", "cave")
+        Directory.Delete(InFolder("games", "cave"), True)
+        Launcher.Close()
+        form = Launcher.Show()
+        ' The start went on to load the saved options.
+        Assert.That(form.cmbTheme.SelectedItem, [Is].EqualTo("Light"))
+        Assert.That(form.FanGamesToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem).Any(Function(i) i.DropDownItems.Count = 1))
+        Open("shmups")
+        Assert.That(Listed(), [Is].EqualTo({"cave"}))
+        AddGame("shmups", "rain")
+        Assert.That(Listed(), [Is].EquivalentTo({"cave", "rain"}))
     End Sub
 
     <Test>
@@ -92,23 +128,32 @@ Public Class FanTests
     Public Sub DeleteAndRenameChangeTheShortcutNotTheGame()
         AddGame("shmups", "cave")
         AddGame("shmups", "rain")
-        form.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "rain").Selected = True
-        Answer("Yes")
+        AddGame("shmups", "moon")
+        For Each item In form.ListView1.Items.Cast(Of ListViewItem).Where(Function(i) i.Text <> "cave")
+            item.Selected = True
+        Next
+        Answer("Yes", "Yes")
         form.DeleteToolStripMenuItem.PerformClick()
         Assert.That(Listed(), [Is].EqualTo({"cave"}))
         Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
         Assert.That(File.Exists(InFolder("games", "rain", "rain.exe")))
 
-        form.ListView1.Items(0).Selected = True
+        AddGame("shmups", "moon")
+        form.ListView1.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "cave").Selected = True
         form.RenameToolStripMenuItem.PerformClick()
         Dim dialog = Global.My.MyProject.Forms.rename
-        Answer("OK")
+        Answer("OK", "OK")
         dialog.btnOK.PerformClick()
-        Assert.That(Messages, [Is].EqualTo({"Please enter a new name or click cancel"}))
+        ' A name that another shortcut has is refused, and the dialog stays.
+        dialog.txtRename.Text = "moon"
+        dialog.btnOK.PerformClick()
+        Assert.That(Messages(0), [Is].EqualTo("Please enter a new name or click cancel"))
+        Assert.That(Messages.Count, [Is].EqualTo(2))
+        Assert.That(File.Exists(InFolder("th", "fan", "shmups", "cave.lnk")))
         dialog.txtRename.Text = "Cave Story"
         dialog.btnOK.PerformClick()
         Assert.That(File.Exists(InFolder("th", "fan", "shmups", "Cave Story.lnk")))
-        Assert.That(Listed(), [Is].EqualTo({"Cave Story"}))
+        Assert.That(Listed(), [Is].EquivalentTo({"Cave Story", "moon"}))
         Assert.That(form.ListView1.Columns.Count, [Is].EqualTo(3))
     End Sub
 
@@ -132,6 +177,12 @@ Public Class FanTests
         Open("puzzle")
         form.RenameFolderToolStripMenuItem.PerformClick()
         Dim renamed = Global.My.MyProject.Forms.rename_folder
+        ' A name that another folder has is refused, and the dialog stays.
+        renamed.txtRename.Text = "shmups"
+        Answer("OK")
+        renamed.btnOK.PerformClick()
+        Assert.That(Messages.Count, [Is].EqualTo(1))
+        Assert.That(Directory.Exists(InFolder("th", "fan", "puzzle")))
         renamed.txtRename.Text = "puzzles"
         renamed.btnOK.PerformClick()
         Assert.That(Directory.Exists(InFolder("th", "fan", "puzzles")))

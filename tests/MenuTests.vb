@@ -31,19 +31,26 @@ Public Class MenuTests
     End Sub
 
     <Test>
-    Public Sub AMissingExeSaysNotFound()
-        Answer("OK")
+    Public Sub AMissingExeOrReplayFolderSaysNotFound()
+        Answer("OK", "OK")
         form.mnuSAEN.PerformClick()
-        Assert.That(Messages, [Is].EqualTo({"th11e.exe not found"}))
+        ' No replay saved yet, so no replay folder.
+        form.mnuSArpy.PerformClick()
+        Assert.That(Messages, [Is].EqualTo({"th11e.exe not found", "Replay folder not found"}))
         Assert.That(Ran(0), [Is].Empty)
     End Sub
 
     <Test>
     Public Sub AppLocaleWritesTheBatchFileAndHandsItToTheShell()
+        Dim folder As String = Path.GetDirectoryName(MakeGame("café", "th11.exe"))
+        form.txtSA.Text = Path.Combine(folder, "th11.exe")
+        Press(form.btnShortcut)
         ' Mono has no Windows shell to run a .bat with, so the hand-over ends in its exception.
         Assert.Throws(Of ComponentModel.Win32Exception)(Sub() form.mnuSAJPAL.PerformClick())
-        Assert.That(File.ReadAllLines(InFolder("th", "apploc.bat")), [Is].EqualTo({"@echo off", "cd C:\Windows\AppPatch",
-            "AppLoc.exe """ & Path.GetDirectoryName(game) & "\th11.exe"" /L0411"}))
+        ' The game starts in its own folder; cmd reads the batch in the OEM code page.
+        Dim oem As Text.Encoding = Text.Encoding.GetEncoding(Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage)
+        Assert.That(File.ReadAllLines(InFolder("th", "apploc.bat"), oem), [Is].EqualTo({"@echo off", "cd /d """ & folder & """",
+            "%windir%\AppPatch\AppLoc.exe """ & folder & "\th11.exe"" /L0411"}))
     End Sub
 
     <Test>
@@ -60,6 +67,10 @@ Public Class MenuTests
         Press(form.btnPC98)
         form.RandomGameToolStripMenuItem.PerformClick()
         Assert.That(Ran(2), [Is].EqualTo({"th11.exe|" & Path.GetDirectoryName(game), "th11.exe|" & Path.GetDirectoryName(game)}))
+        ' With no game left to pick from, Random does nothing.
+        Global.My.MySettings.Default.sa = CheckState.Unchecked
+        Press(form.btnPC98)
+        Assert.That(Ran(3), [Is].EqualTo({"th11.exe|" & Path.GetDirectoryName(game), "th11.exe|" & Path.GetDirectoryName(game)}))
     End Sub
 
     <Test>

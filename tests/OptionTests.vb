@@ -92,6 +92,14 @@ Public Class OptionTests
     End Sub
 
     <Test>
+    Public Sub AThemeIsSavedEvenWithoutTheCharactersPicture()
+        form.cmbChar.SelectedItem = "Utsuho Reiuji"
+        File.Delete(InFolder("th", "char", "thl_utsuho.png"))
+        form.cmbTheme.SelectedItem = "Dark"
+        Assert.That(Global.My.MySettings.Default.theme, [Is].EqualTo("Dark"))
+    End Sub
+
+    <Test>
     Public Sub GreyOutAndCustomImages()
         form.txtSA.Text = MakeGame("sa", "th11.exe")
         Press(form.btnShortcut)
@@ -102,10 +110,6 @@ Public Class OptionTests
             red.SetPixel(0, 0, Color.Red)
             red.Save(InFolder("th", "th10.png"))
         End Using
-        ' The handler reads the option saved before this change, so the pictures come with the
-        ' next change after it was saved as checked.
-        form.chkCstmImg.Checked = True
-        form.chkCstmImg.Checked = False
         form.chkCstmImg.Checked = True
         Assert.That(Pixel(form.btnMoF.BackgroundImage).ToArgb(), [Is].EqualTo(Color.Red.ToArgb()))
         ' No th11.png: that button keeps its picture.

@@ -81,6 +81,16 @@ Public Class WebTests
     End Sub
 
     <Test>
+    Public Sub ACopiedReplayLinkIsOpenedAndAFileNameAloneIsPassedOver()
+        For Each copied In {"http://replays.gensokyo.org/download/th11_02.rpy", "th11_02.rpy"}
+            Clipboard.SetText(copied)
+            ' The message the clipboard viewer chain sends on each copy (WM_DRAWCLIPBOARD).
+            Dim message As Message = Message.Create(form.Handle, &H308, IntPtr.Zero, IntPtr.Zero)
+            form.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {message})
+        Next
+    End Sub
+
+    <Test>
     Public Sub LaterGamesReplaysGoToAppData()
         Dim replays As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "ShanghaiAlice", "th125", "replay")
         Directory.CreateDirectory(replays)

@@ -332,9 +332,11 @@ Partial Public Class main
         ' This block also sets the text colour, which no other picture block does. Changing which
         ' character gets white text means editing both this test and the opposite test below it.
         If cmbChar.SelectedItem = "Utsuho Reiuji" Or cmbChar.SelectedItem = "霊烏路 空" Then
-            For Each page As TabPage In TabControl1.TabPages
-                page.BackgroundImage = New Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
-            Next
+            If File.Exists(".\th\char\thl_utsuho.png") Then
+                For Each page As TabPage In TabControl1.TabPages
+                    page.BackgroundImage = New Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
+                Next
+            End If
             ' Only Utsuho switches the game checkboxes to white text. The white stays until a
             ' later selection runs the theme branch below and recolours them.
             chkSoEW.ForeColor = Color.White
@@ -387,6 +389,9 @@ Partial Public Class main
                 chkSA.ForeColor = Color.Transparent
                 chkDDC.ForeColor = Color.Transparent
                 chkSoku.ForeColor = Color.Transparent
+                chkGFW.ForeColor = Color.Transparent
+                chkULIL.ForeColor = Color.Transparent
+                chkDS.ForeColor = Color.Transparent
             End If
         End If
         ' The colour logic above does not depend on the picture blocks. Characters listed after it

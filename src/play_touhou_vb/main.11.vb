@@ -49,9 +49,13 @@ Partial Public Class main
         ) Handles mnuEoSDrpy.Click
 
         Dim shortcut As String = GetTargetPath(".\th\th06.lnk")
-        ' Replays are looked up in a replay subfolder of the game folder. The same rule as above
-        ' applies: the folder must exist or Process.Start raises.
-        Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        ' Replays are looked up in a replay subfolder of the game folder. Until the game has saved
+        ' a replay there is no such folder, and a message says so.
+        If IO.Directory.Exists(IO.Path.GetDirectoryName(shortcut) + "\replay\") Then
+            Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -80,8 +84,8 @@ Partial Public Class main
 
     ''' <summary>
     ''' Starts th06.exe under Japanese locale emulation by writing a three-line batch file and
-    ''' running it, then deletes that file. Unlike the direct launch, the game is not given its own
-    ''' folder as working directory here.
+    ''' running it, then deletes that file. As with the direct launch, the game starts in its own
+    ''' folder.
     ''' </summary>
     Private Sub mnuEoSDJPAL_Click( _
         ByVal sender As System.Object, ByVal e As System.EventArgs _
@@ -91,17 +95,18 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\th06.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            ' AppLoc.exe is then called by bare name, so the batch first changes to the folder it
-            ' is expected to be in.
-            sb.AppendLine("cd C:\Windows\AppPatch")
+            ' The batch changes to the game folder, drive included, and calls AppLoc.exe in the
+            ' Windows folder by its full path.
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             ' The path is quoted so that a game folder containing spaces still reaches AppLoc as
             ' one argument. 0411 is the Japanese locale ID that AppLoc is asked to emulate.
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th06.exe"" /L0411")
             ' All the locale-emulation items share this one batch path. WriteAllText replaces the
             ' file each time, so the last item clicked decides its contents. The th folder must
-            ' exist relative to the current working directory, or this write raises.
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            ' exist relative to the current working directory, or this write raises. It is written
+            ' in the OEM code page, the one the command interpreter reads a batch file in.
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             ' This and the sleep after Start each block the UI thread for 1000 ms, so the window
             ' is unresponsive for about two seconds per launch.
             Threading.Thread.Sleep(1000)
@@ -174,10 +179,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\custom.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -226,7 +231,11 @@ Partial Public Class main
         ) Handles mnuPCBrpy.Click
 
         Dim shortcut As String = GetTargetPath(".\th\th07.lnk")
-        Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        If IO.Directory.Exists(IO.Path.GetDirectoryName(shortcut) + "\replay\") Then
+            Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -261,10 +270,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\th07.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th07.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -326,10 +335,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\custom.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -375,7 +384,11 @@ Partial Public Class main
         ) Handles mnuINrpy.Click
 
         Dim shortcut As String = GetTargetPath(".\th\th08.lnk")
-        Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        If IO.Directory.Exists(IO.Path.GetDirectoryName(shortcut) + "\replay\") Then
+            Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -409,10 +422,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\th08.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th08.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -474,10 +487,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\custom.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -523,7 +536,11 @@ Partial Public Class main
         ) Handles mnuPoFVrpy.Click
 
         Dim shortcut As String = GetTargetPath(".\th\th09.lnk")
-        Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        If IO.Directory.Exists(IO.Path.GetDirectoryName(shortcut) + "\replay\") Then
+            Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -557,10 +574,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\th09.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th09.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -622,10 +639,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\custom.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -671,7 +688,11 @@ Partial Public Class main
         ) Handles mnuMoFrpy.Click
 
         Dim shortcut As String = GetTargetPath(".\th\th10.lnk")
-        Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        If IO.Directory.Exists(IO.Path.GetDirectoryName(shortcut) + "\replay\") Then
+            Call Process.Start(IO.Path.GetDirectoryName(shortcut) + "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -705,10 +726,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\th10.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th10.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -770,10 +791,10 @@ Partial Public Class main
         If IO.File.Exists(IO.Path.GetDirectoryName(shortcut) + "\custom.exe") Then
             Dim sb As New Text.StringBuilder
             sb.AppendLine("@echo off")
-            sb.AppendLine("cd C:\Windows\AppPatch")
-            sb.AppendLine("AppLoc.exe """ + _
+            sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
+            sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString)
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"

@@ -21,8 +21,7 @@ Partial Public Class main
 
     ''' <summary>
     ''' Replays for this game live in the install folder next to the shortcut's target, not under
-    ''' AppData as for th13 and later. Nothing checks the folder first, so Process.Start throws if
-    ''' it is missing.
+    ''' AppData as for th13 and later. A missing folder is reported with a message.
     ''' </summary>
     Private Sub mnuSArpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSArpy.Click
 
@@ -31,7 +30,11 @@ Partial Public Class main
         ' launcher's current directory, not its exe location.
         Dim the_file As String = GetTargetPath(".\th\th11.lnk")
 
-        System.Diagnostics.Process.Start(Path.GetDirectoryName(the_file) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(the_file) & "\replay\") Then
+            System.Diagnostics.Process.Start(Path.GetDirectoryName(the_file) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -82,18 +85,18 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            ' AppLoc.exe is named without a folder on the next line, so this cd is what lets cmd
-            ' find it in AppPatch.
-            mysb.AppendLine("cd C:\Windows\AppPatch")
+            ' The game starts in its own folder, on its own drive, and AppLoc.exe is named with the
+            ' Windows folder on the next line.
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             ' The path is quoted because install folders may contain spaces. Every % is doubled
             ' because cmd expands %...% inside batch files. For example, C:\Games\100%\th11 is
             ' written as C:\Games\100%%\th11, and cmd reads it back with a single %.
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th11.exe"" /L0411")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th11.exe"" /L0411")
 
             ' All AL handlers write this one file name. Each handler runs to completion on the UI
             ' thread, so one click's write, start and delete finish before another handler can
             ' begin.
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             ' Both sleeps run on the UI thread, so the form stops responding for about two seconds
             ' per click.
@@ -191,10 +194,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -288,7 +291,11 @@ Partial Public Class main
 
         Dim the_file As String = GetTargetPath(".\th\th12.lnk")
 
-        System.Diagnostics.Process.Start(Path.GetDirectoryName(the_file) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(the_file) & "\replay\") Then
+            System.Diagnostics.Process.Start(Path.GetDirectoryName(the_file) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
 
     End Sub
 
@@ -331,10 +338,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th12.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th12.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -416,10 +423,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -500,13 +507,13 @@ Partial Public Class main
 
     ''' <summary>
     ''' From th13 on, replays are under AppData\ShanghaiAlice\&lt;game&gt;\replay rather than the
-    ''' install folder. Only the game folder is checked, so a missing replay subfolder still reaches
-    ''' Process.Start.
+    ''' install folder. The replay subfolder itself is checked, as it appears only with the first
+    ''' saved replay.
     ''' </summary>
     Private Sub mnuTDrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTDrpy.Click
 
 
-        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th13") Then
+        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th13\replay") Then
 
             System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th13\replay")
 
@@ -560,10 +567,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th13.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th13.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -646,10 +653,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -724,12 +731,11 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Same AppData layout as th13. The existence check covers the game folder, not the replay
-    ''' subfolder.
+    ''' Same AppData layout as th13. The existence check covers the replay subfolder.
     ''' </summary>
     Private Sub mnuDDCrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDDCrpy.Click
 
-        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th14") Then
+        If Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th14\replay") Then
 
             System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th14\replay")
 
@@ -791,10 +797,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th14.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th14.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -864,10 +870,10 @@ Partial Public Class main
 
             Dim mysb As New StringBuilder()
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 
@@ -917,14 +923,14 @@ Partial Public Class main
 
     ''' <summary>
     ''' Two AppData folder names are tried in a fixed order, th15 first and then th15tr. Only the
-    ''' first one found is opened, so if both exist th15tr is never reached from this menu.
+    ''' first replay folder found is opened, so if both exist th15tr is never reached from this menu.
     ''' </summary>
     Private Sub mnuLoLKrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoLKrpy.Click
 
 
         Dim myFile As Boolean
 
-        myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15")
+        myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15\replay")
 
         If myFile Then
 
@@ -934,7 +940,7 @@ Partial Public Class main
 
             ' This is reached only when th15 is absent. If th15tr is also absent, the message box
             ' is the only outcome.
-            myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr")
+            myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr\replay")
 
             If myFile Then
 
@@ -1024,10 +1030,10 @@ Partial Public Class main
             Dim mysb As New StringBuilder()
 
             mysb.AppendLine("@echo off")
-            mysb.AppendLine("cd C:\Windows\AppPatch")
-            mysb.AppendLine("AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th15.exe"" /L0411")
+            mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
+            mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th15.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString())
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
 
             System.Threading.Thread.Sleep(1000)
 

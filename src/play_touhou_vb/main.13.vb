@@ -55,16 +55,16 @@ Partial Public Class main
             Dim p As Process
             Dim ac_cfg As New StringBuilder()
             ac_cfg.AppendLine("@echo off")
-            ' AppLoc is only looked for in this fixed folder and its presence is never checked. If
+            ' AppLoc is only looked for in the Windows folder and its presence is never checked. If
             ' it is absent, the batch fails and the launcher shows no message.
-            ac_cfg.AppendLine("cd C:\Windows\AppPatch")
+            ac_cfg.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ' The doubled quotes keep a folder with spaces as one argument, e.g. AppLoc.exe
             ' "C:\Games\th15\custom.exe" /L0411. 0411 is the Windows locale ID for Japanese.
-            ac_cfg.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\custom.exe"" /L0411")
+            ac_cfg.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\custom.exe"" /L0411")
             ' All locale-emulation handlers write and delete this same relative file. A second
             ' such click during the two pauses overwrites or deletes the batch the first one is
             ' still using.
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString())
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             ' Both pauses run on the UI thread, so the form stops responding for about two seconds
             ' per launch.
             Thread.Sleep(1000)
@@ -106,12 +106,16 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Unlike the launch handlers, the replay folder is not checked for, so if it does not exist
-    ''' Process.Start throws.
+    ''' As with the launch handlers, the replay folder is checked for, and a missing one is reported
+    ''' with a message.
     ''' </summary>
     Private Sub mnuIaMPrpy_Click(sender As Object, e As EventArgs) Handles mnuIaMPrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th075.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuIaMPJP_Click(sender As Object, e As EventArgs) Handles mnuIaMPJP.Click
@@ -136,9 +140,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th075.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th075.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -190,9 +194,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_cfg As New StringBuilder()
             ac_cfg.AppendLine("@echo off")
-            ac_cfg.AppendLine("cd C:\Windows\AppPatch")
-            ac_cfg.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\config.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString())
+            ac_cfg.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_cfg.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\config.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -213,7 +217,11 @@ Partial Public Class main
 
     Private Sub mnuSWRrpy_Click(sender As Object, e As EventArgs) Handles mnuSWRrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th105.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuSWRJP_Click(sender As Object, e As EventArgs) Handles mnuSWRJP.Click
@@ -237,9 +245,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th105.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th105.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -272,7 +280,11 @@ Partial Public Class main
 
     Private Sub mnuUNLrpy_Click(sender As Object, e As EventArgs) Handles mnuUNLrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th123.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuUNLJP_Click(sender As Object, e As EventArgs) Handles mnuUNLJP.Click
@@ -296,9 +308,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th123.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th123.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -331,7 +343,11 @@ Partial Public Class main
 
     Private Sub mnuHMrpy_Click(sender As Object, e As EventArgs) Handles mnuHMrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th135.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuHMJP_Click(sender As Object, e As EventArgs) Handles mnuHMJP.Click
@@ -355,9 +371,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th135.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th135.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -390,7 +406,11 @@ Partial Public Class main
 
     Private Sub mnuULILrpy_Click(sender As Object, e As EventArgs) Handles mnuULILrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th145.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuULILJP_Click(sender As Object, e As EventArgs) Handles mnuULILJP.Click
@@ -414,9 +434,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th145.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th145.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -449,7 +469,11 @@ Partial Public Class main
 
     Private Sub mnuStBrpy_Click(sender As Object, e As EventArgs) Handles mnuStBrpy.Click
         Dim lnk As String = CStr(GetTargetPath(".\th\th095.lnk"))
-        Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        If Directory.Exists(Path.GetDirectoryName(lnk) & "\replay\") Then
+            Process.Start(Path.GetDirectoryName(lnk) & "\replay\")
+        Else
+            MsgBox("Replay folder not found", MsgBoxStyle.Information)
+        End If
     End Sub
 
     Private Sub mnuStBJP_Click(sender As Object, e As EventArgs) Handles mnuStBJP.Click
@@ -473,9 +497,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_run As New StringBuilder()
             ac_run.AppendLine("@echo off")
-            ac_run.AppendLine("cd C:\Windows\AppPatch")
-            ac_run.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th095.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString())
+            ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th095.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -520,9 +544,9 @@ Partial Public Class main
             Dim p As Process
             Dim ac_cfg As New StringBuilder()
             ac_cfg.AppendLine("@echo off")
-            ac_cfg.AppendLine("cd C:\Windows\AppPatch")
-            ac_cfg.AppendLine("AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString())
+            ac_cfg.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
+            ac_cfg.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\custom.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -555,9 +579,8 @@ Partial Public Class main
     ''' executable.
     ''' </summary>
     Private Sub mnuDSrpy_Click(sender As Object, e As EventArgs) Handles mnuDSrpy.Click
-        ' Only the th125 folder is checked. If its replay subfolder is missing, Process.Start
-        ' throws.
-        If Directory.Exists(Environment.GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th125") Then
+        ' The replay subfolder is checked, as it appears only with the first saved replay.
+        If Directory.Exists(Environment.GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th125\replay") Then
             Process.Start(Environment.GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th125\replay")
         Else
             MsgBox("AppData folder not found", MsgBoxStyle.Information)

@@ -20,16 +20,16 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\th125.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            ' AppLoc.exe is then run by a relative name, which resolves only if it sits in this
-            ' fixed folder.
-            batString.AppendLine("cd C:\Windows\AppPatch")
+            ' The game starts in its own folder, on its own drive, and AppLoc.exe is run from the
+            ' Windows folder.
+            batString.AppendLine("cd /d """ & System.IO.Path.GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             ' In a batch file % starts variable expansion, so each % in the folder path is doubled
             ' to stay literal. /L0411 is the Japanese locale ID passed to AppLoc. The exe path is
             ' wrapped in quotes so spaces in the folder survive.
-            batString.AppendLine("AppLoc.exe """ & System.IO.Path.GetDirectoryName(strFilePath).Replace("%", "%%") & "\th125.exe"" /L0411")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & System.IO.Path.GetDirectoryName(strFilePath).Replace("%", "%%") & "\th125.exe"" /L0411")
             ' The batch name is the same for every AppLocale menu item and is relative to the
             ' current directory, so all of them write, run and delete the same .\th\apploc.bat.
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -83,9 +83,9 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\custom.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            batString.AppendLine("cd C:\Windows\AppPatch")
-            batString.AppendLine("AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -124,8 +124,8 @@ Partial Public Class main
 
 #Region "Replay"
     Private Sub mnuGFWrpy_Click(sender As System.Object, e As System.EventArgs) Handles mnuGFWrpy.Click
-        ' Only the per-game AppData folder is checked, and its replay subfolder is the one opened.
-        If Directory.Exists(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th128") Then
+        ' The replay subfolder of the per-game AppData folder is checked and opened.
+        If Directory.Exists(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th128\replay") Then
             Process.Start(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th128\replay")
         Else
             MsgBox("AppData folder not found", MsgBoxStyle.Information)
@@ -163,9 +163,9 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\th128.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            batString.AppendLine("cd C:\Windows\AppPatch")
-            batString.AppendLine("AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th128.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th128.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -213,9 +213,9 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\custom.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            batString.AppendLine("cd C:\Windows\AppPatch")
-            batString.AppendLine("AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -250,7 +250,7 @@ Partial Public Class main
 
 #Region "Replay"
     Private Sub mnuISCrpy_Click(sender As System.Object, e As System.EventArgs) Handles mnuISCrpy.Click
-        If Directory.Exists(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th143") Then
+        If Directory.Exists(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th143\replay") Then
             Process.Start(GetFolderPath(SpecialFolder.ApplicationData) & "\ShanghaiAlice\th143\replay")
         Else
             MsgBox("AppData folder not found", MsgBoxStyle.Information)
@@ -288,9 +288,9 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\th143.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            batString.AppendLine("cd C:\Windows\AppPatch")
-            batString.AppendLine("AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th143.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th143.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -338,9 +338,9 @@ Partial Public Class main
         If File.Exists(GetDirectoryName(strFilePath) & "\custom.exe") Then
             Dim batString As New StringBuilder
             batString.AppendLine("@echo off")
-            batString.AppendLine("cd C:\Windows\AppPatch")
-            batString.AppendLine("AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString())
+            batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
+            batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -370,6 +370,12 @@ Partial Public Class main
         ' exactly 0. For example, 0.5 * 24 = 12 picks btnUFO, and 0.01 * 24 = 0.24 rounds up to 1
         ' and picks btnHRtP. A 0 matches no branch below and the click does nothing.
         Dim randomNum As Integer = Math.Ceiling(Rnd() * 24)
+        ' With every game unchecked there is nothing to pick, and drawing again would never end.
+        If {My.Settings.hrtp, My.Settings.soew, My.Settings.podd, My.Settings.lls, My.Settings.ms, My.Settings.eosd,
+            My.Settings.pcb, My.Settings._in, My.Settings.pofv, My.Settings.mof, My.Settings.sa, My.Settings.ufo,
+            My.Settings.td, My.Settings.ddc, My.Settings.iamp, My.Settings.swr, My.Settings.soku, My.Settings.hm,
+            My.Settings.stb, My.Settings.ds, My.Settings.gfw, My.Settings.isc, My.Settings.ulil, My.Settings.lolk
+            }.All(Function(state) state = CheckState.Unchecked) Then Exit Sub
         If randomNum.ToString() = "1" Then
             ' Any state other than Unchecked counts as enabled, so Indeterminate also allows the
             ' game. A disabled pick draws again by calling this handler recursively with Nothing
@@ -591,8 +597,8 @@ Partial Public Class main
 
             Dim fileIcon As System.Drawing.Icon
             ' ExtractAssociatedIcon throws FileNotFoundException when the resolved path does not
-            ' exist, so one broken entry stops the listing of the rest.
-            fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(GetTargetPath(fi.FullName))
+            ' exist, so a shortcut whose game was moved shows the shortcut's own icon.
+            fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(If(File.Exists(GetTargetPath(fi.FullName)), GetTargetPath(fi.FullName), fi.FullName))
             ' Bound (2) gives three sub-items: last-access date, the path GetTargetPath returns,
             ' and the file's own full path.
             Dim fileSubItems As ListViewItem.ListViewSubItem() = New System.Windows.Forms.ListViewItem.ListViewSubItem(2) {New ListViewItem.ListViewSubItem(lvItem, fi.LastAccessTime.ToShortDateString()), New ListViewItem.ListViewSubItem(lvItem, GetTargetPath(fi.FullName)), New ListViewItem.ListViewSubItem(lvItem, fi.FullName)}
@@ -610,7 +616,7 @@ Partial Public Class main
         ListView1.View = My.Settings.view
         ' set sort to what was saved respectively on exit
         ListView1.Sorting = My.Settings.sort
-        If My.Settings.view = View.Details Or View.List Then
+        If My.Settings.view = View.Details Or My.Settings.view = View.List Then
             ' HeaderSize fits each column to its header text. ColumnHeader2 is then set to zero
             ' width, which hides that column.
             ListView1.AutoResizeColumns(ColumnHeaderAutoResizeStyle.HeaderSize)

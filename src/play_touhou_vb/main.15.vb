@@ -46,7 +46,7 @@ Partial Public Class main
         'Double clicking on items in the listview
         If ListView1.SelectedItems.Count > 0 Then
             For Each item As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = ListView1.SelectedItems(0)
+                Dim itm As ListViewItem = item
                 System.Diagnostics.Process.Start(itm.SubItems(3).Text)
             Next
 
@@ -172,14 +172,14 @@ Partial Public Class main
                     Dim shell As New IWshRuntimeLibrary.WshShell
                     Dim shortcut As IWshRuntimeLibrary.WshShortcut
 
-                    ' The shortcut path is built from the selected node's Text alone. Choosing
+                    ' The shortcut path is built from the selected node's path in the tree. Choosing
                     ' C:\games\Game.exe with folder "shmups" selected writes
                     ' .\th\fan\shmups\Game.lnk, and with "fan" selected writes .\th\fan\Game.lnk.
                     ' Two files with the same base name map to the same .lnk path.
                     If TreeView1.SelectedNode.Text = "fan" Then
                         shortcut = CType(shell.CreateShortcut(".\th\fan\" & Path.GetFileNameWithoutExtension(dlg.FileName) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
                     Else
-                        shortcut = CType(shell.CreateShortcut(".\th\fan\" & TreeView1.SelectedNode.Text & "\" & Path.GetFileNameWithoutExtension(dlg.FileName) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
+                        shortcut = CType(shell.CreateShortcut(".\th\" & TreeView1.SelectedNode.FullPath & "\" & Path.GetFileNameWithoutExtension(dlg.FileName) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
                     End If
 
                     'set properties
@@ -209,8 +209,9 @@ Partial Public Class main
                     Item = Nothing
                     For Each File As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
-                        ' The icon comes from the shortcut's target, not from the .lnk file.
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(GetTargetPath(File.FullName))
+                        ' The icon comes from the shortcut's target, or from the .lnk file when the
+                        ' target is gone.
+                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(File.FullName)), GetTargetPath(File.FullName), File.FullName))
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
@@ -284,7 +285,7 @@ Partial Public Class main
         ' open target folder 
         If ListView1.SelectedItems.Count > 0 Then
             For Each item As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = ListView1.SelectedItems(0)
+                Dim itm As ListViewItem = item
                 ' This opens the folder containing the shortcut's target, not the folder holding
                 ' the .lnk.
                 System.Diagnostics.Process.Start(Path.GetDirectoryName(GetTargetPath(itm.SubItems(3).Text)))
@@ -303,7 +304,7 @@ Partial Public Class main
             'select all items to run
             If ListView1.SelectedItems.Count > 0 Then
                 For Each item As ListViewItem In ListView1.SelectedItems
-                    Dim itm As ListViewItem = ListView1.SelectedItems(0)
+                    Dim itm As ListViewItem = item
 
                     'now execute!
                     Dim Ys As New Process
@@ -325,7 +326,7 @@ Partial Public Class main
     Private Sub DeleteToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         If ListView1.SelectedItems.Count > 0 Then
             For Each selectedItem As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = ListView1.SelectedItems(0)
+                Dim itm As ListViewItem = selectedItem
                 ' SubItems(0) is the name without extension that the user sees in the list.
                 If MsgBox("Delete " & itm.SubItems(0).Text & "?", vbYesNo) = vbYes Then
                     ' Only the .lnk shortcut is deleted. The game it points to is left in place.
@@ -344,7 +345,7 @@ Partial Public Class main
                     Item = Nothing
                     For Each File As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(GetTargetPath(File.FullName))
+                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(File.FullName)), GetTargetPath(File.FullName), File.FullName))
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
@@ -380,8 +381,8 @@ Partial Public Class main
             End If
         Else
             Dim FileRandom As FileInfo
-            ' Otherwise the pick comes from the subfolder named by the selected node's Text.
-            FileRandom = GetRandomFile(".\th\fan\" & TreeView1.SelectedNode.Text & "\")
+            ' Otherwise the pick comes from the selected folder, found by the node's path in the tree.
+            FileRandom = GetRandomFile(".\th\" & TreeView1.SelectedNode.FullPath & "\")
             If MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
                 Process.Start(FileRandom.FullName.ToString)
             End If
@@ -395,10 +396,12 @@ Partial Public Class main
     Private Sub DeleteFolderToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteFolderToolStripMenuItem.Click
         ' The root "fan" folder is protected. Any other selected folder is deleted with all its
         ' files and subfolders.
-        If TreeView1.SelectedNode.Text <> "fan" Then
+        If TreeView1.SelectedNode Is Nothing Then
+            MsgBox("Please select a folder on the left")
+        ElseIf TreeView1.SelectedNode.Text <> "fan" Then
             If MsgBox("Delete '" & TreeView1.SelectedNode.Text & "' folder and all its contents?", vbYesNo) = vbYes Then
                 Dim Folder As String
-                Folder = ".\th\fan\" & TreeView1.SelectedNode.Text
+                Folder = ".\th\" & TreeView1.SelectedNode.FullPath
                 System.IO.Directory.Delete(Folder, True)
                 ' After the delete, the tree is rebuilt from disk rather than edited.
                 TreeView1.Nodes.Clear()
@@ -410,7 +413,11 @@ Partial Public Class main
     End Sub
 
     Private Sub RenameFolderToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RenameFolderToolStripMenuItem.Click
-        rename_folder.Show()
+        If TreeView1.SelectedNode Is Nothing Then
+            MsgBox("Please select a folder on the left")
+        Else
+            rename_folder.Show()
+        End If
     End Sub
 
     Private Sub ListView1_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles ListView1.DragDrop
@@ -442,7 +449,7 @@ Partial Public Class main
                     If TreeView1.SelectedNode.Text = "fan" Then
                         shortcut = CType(shell.CreateShortcut(".\th\fan\" & Path.GetFileNameWithoutExtension(file) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
                     Else
-                        shortcut = CType(shell.CreateShortcut(".\th\fan\" & TreeView1.SelectedNode.Text & "\" & Path.GetFileNameWithoutExtension(file) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
+                        shortcut = CType(shell.CreateShortcut(".\th\" & TreeView1.SelectedNode.FullPath & "\" & Path.GetFileNameWithoutExtension(file) & ".lnk"), IWshRuntimeLibrary.WshShortcut)
                     End If
 
                     'set properties
@@ -470,7 +477,7 @@ Partial Public Class main
                     Item = Nothing
                     For Each FileEntry As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(FileEntry.Name), FileEntry.FullName)
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(GetTargetPath(FileEntry.FullName))
+                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(FileEntry.FullName)), GetTargetPath(FileEntry.FullName), FileEntry.FullName))
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, FileEntry.LastAccessTime.ToShortDateString)

@@ -16,9 +16,10 @@ Partial Public Class main
         ' "th" test looks at the whole URL, not just the file name. Every other link navigates
         ' normally.
         If e.Url.ToString.EndsWith(".rpy") And e.Url.ToString.Contains("th") Then
-            ' This takes the text after the last "/" as the file name. If there is no "/",
-            ' LastIndexOf gives -1, so the start is 0 and the whole URL is used.
-            Dim chkLine As String = e.Url.ToString.Substring(e.Url.ToString.LastIndexOf("/") + 1)
+            ' This takes the text after the last "/" or "\" as the file name, so the replay stays in
+            ' its folder. If there is neither, LastIndexOfAny gives -1, so the start is 0 and the
+            ' whole URL is used.
+            Dim chkLine As String = e.Url.ToString.Substring(e.Url.ToString.LastIndexOfAny("/\".ToCharArray) + 1)
             ' Navigation is cancelled before the prompt, so the browser never handles the file
             ' itself, even if the user answers No.
             e.Cancel = True

@@ -121,7 +121,7 @@ Partial Public Class main
     End Sub
 
     Private Sub chkCstmImg_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkCstmImg.CheckedChanged
-        If My.Settings.cstmimg = CheckState.Checked Then
+        If chkCstmImg.CheckState = CheckState.Checked Then
             ' A missing png leaves that button's image unchanged. One that exists but is not a
             ' valid image makes the Bitmap constructor throw, and the buttons after it are not
             ' reached.
@@ -206,7 +206,7 @@ Partial Public Class main
             End If
 
         End If
-        ' Saved after the image block has run.
+        ' Saved after the image block, which reads the box itself.
         My.Settings.cstmimg = chkCstmImg.CheckState
         My.Settings.Save()
     End Sub

@@ -76,8 +76,8 @@ Partial Public Class main
         Dim Shortcut As Object = Shell.CreateShortcut(FileName)
         'Grab Target Path of Shortcut
         Dim TargetPath As Object = Shortcut.TargetPath
-        'Save Shortcut
-        Shortcut.Save()
+        'Save Shortcut, only one that is there, so that reading a missing one does not make it
+        If File.Exists(FileName) Then Shortcut.Save()
         Return TargetPath
     End Function
     Private Function GetTitle() As String

@@ -11,9 +11,11 @@ Partial Public Class main
     Private Const WM_DRAWCLIPBOARD As Integer = 776
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         If m.Msg = WM_DRAWCLIPBOARD Then
-            If Clipboard.GetText.EndsWith(".rpy") And Clipboard.GetText.Contains("th") Then
+            ' Only a whole address is opened; a copied file name alone is not a link.
+            Dim copied As Uri = Nothing
+            If Clipboard.GetText.EndsWith(".rpy") And Clipboard.GetText.Contains("th") AndAlso Uri.TryCreate(Clipboard.GetText, UriKind.Absolute, copied) Then
                 TopMost = True
-                WebBrowser5.Navigate(New Uri(Clipboard.GetText))
+                WebBrowser5.Navigate(copied)
                 TopMost = False
             End If
         End If

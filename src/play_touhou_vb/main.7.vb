@@ -363,6 +363,7 @@ Partial Public Class main
                 btnPoFV.ForeColor = Color.Black
                 btnMoF.ForeColor = Color.Black
                 btnSA.ForeColor = Color.Black
+                btnUFO.ForeColor = Color.Black
                 btnTD.ForeColor = Color.Black
                 btnDDC.ForeColor = Color.Black
                 btnLoLK.ForeColor = Color.Black

@@ -499,15 +499,16 @@ Partial Public Class main
         ' Other characters neither set nor clear BackgroundImage, so an image set earlier stays on
         ' the pages.
         If cmbChar.SelectedItem = "Utsuho Reiuji" Or cmbChar.SelectedItem = "霊烏路 空" Then
-            For Each col As TabPage In TabControl1.TabPages
-                ' Each tab page gets its own Bitmap, so the file is read once per page. The
-                ' MemoryStream is left open because a Bitmap built from a stream needs that stream
-                ' for as long as the image is used. If reading or decoding fails, the exception
-                ' leaves the handler before the theme is saved.
-                col.BackgroundImage = New System.Drawing.Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
-            Next
-            ' This list lacks chkLoLK, so with this character that box keeps its theme colour
-            ' while the others turn white.
+            ' A missing picture leaves the pages as they are, so the theme is still saved below.
+            If File.Exists(".\th\char\thl_utsuho.png") Then
+                For Each col As TabPage In TabControl1.TabPages
+                    ' Each tab page gets its own Bitmap, so the file is read once per page. The
+                    ' MemoryStream is left open because a Bitmap built from a stream needs that
+                    ' stream for as long as the image is used.
+                    col.BackgroundImage = New System.Drawing.Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
+                Next
+            End If
+            ' The same boxes turn white as when the character is chosen (cmbChar).
             chkSoEW.ForeColor = Color.White
             chkMS.ForeColor = Color.White
             chkPCB.ForeColor = Color.White
@@ -519,6 +520,9 @@ Partial Public Class main
             chkSA.ForeColor = Color.White
             chkDDC.ForeColor = Color.White
             chkSoku.ForeColor = Color.White
+            chkGFW.ForeColor = Color.White
+            chkULIL.ForeColor = Color.White
+            chkDS.ForeColor = Color.White
         End If
         ' Only the theme is stored; the character and image-mode choices are not saved here. The
         ' setting holds the display string, so a Japanese label is saved as Japanese text and must

@@ -29,8 +29,13 @@ Public Class rename
 
         'Check that the given name is not the same as the original when cased.
         If String.Compare(txtRename.Text, (selected.SubItems(0).Text), True) <> 0 Then
-            'Make amendments to the file
-            My.Computer.FileSystem.RenameFile(selected.SubItems(3).Text, txtRename.Text & ".lnk")
+            'Make amendments to the file; a name that is taken or not allowed is shown and the dialog stays
+            Try
+                My.Computer.FileSystem.RenameFile(selected.SubItems(3).Text, txtRename.Text & ".lnk")
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Return
+            End Try
             'Update list
             main.ListView1.Items.Clear()
             Dim tn As TreeNode = main.TreeView1.SelectedNode
@@ -39,7 +44,7 @@ Public Class rename
             For Each fi As FileInfo In dir.GetFiles()
                 lvi = New ListViewItem(Path.GetFileNameWithoutExtension(fi.Name), fi.FullName)
                 'Display the icon
-                Dim file_icon As Icon = Icon.ExtractAssociatedIcon(CStr(main.GetTargetPath(fi.FullName)))
+                Dim file_icon As Icon = Icon.ExtractAssociatedIcon(If(File.Exists(CStr(main.GetTargetPath(fi.FullName))), CStr(main.GetTargetPath(fi.FullName)), fi.FullName))
                 ' Sub items follow the name column: last access date, target path, then full path,
                 ' which gives the full path index 3.
                 Dim subItems As ListViewItem.ListViewSubItem() = New ListViewItem.ListViewSubItem(2) {New ListViewItem.ListViewSubItem(lvi, fi.LastAccessTime.ToShortDateString),

@@ -5,7 +5,7 @@ Imports System.IO
 
 Namespace play_touhou_vb
 ''' <summary>
-''' Dialog that renames a folder directly under .\th\fan, chosen by the node selected in the main
+''' Dialog that renames a folder under .\th\fan, chosen by the node selected in the main
 ''' tree view.
 ''' </summary>
 Public Class rename_folder
@@ -34,14 +34,19 @@ Public Class rename_folder
     End Sub
 
     ''' <summary>
-    ''' The path is relative to the working directory and joins .\th\fan\ with the node text, so the
-    ''' node text must equal the folder's name.
+    ''' The path is relative to the working directory and joins .\th\ with the node's path in the
+    ''' tree, so each node's text must equal its folder's name.
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         'Check that the current folder is not the fan folder
         If main.TreeView1.SelectedNode.Text <> "fan" Then
-            'Use given name to rename directory
-            My.Computer.FileSystem.RenameDirectory(".\th\fan\" + main.TreeView1.SelectedNode.Text, txtRename.Text)
+            'Use given name to rename directory; a name that is taken or not allowed is shown and the dialog stays
+            Try
+                My.Computer.FileSystem.RenameDirectory(".\th\" + main.TreeView1.SelectedNode.FullPath, txtRename.Text)
+            Catch ex As Exception
+                MsgBox(ex.Message)
+                Return
+            End Try
             'Update file list
             main.TreeView1.Nodes.Clear()
             ' The whole tree is cleared and rebuilt, so the selected node is a new object
