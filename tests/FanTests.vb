@@ -159,6 +159,10 @@ Public Class FanTests
 
     <Test>
     Public Sub RandomFanGamePlaysOneOfTheFolder()
+        ' No fan game yet: nothing to ask about.
+        form.RandomFangameToolStripMenuItem.PerformClick()
+        form.RandomGameToolStripMenuItem1.PerformClick()
+        Assert.That(Messages, [Is].Empty)
         AddGame("shmups", "cave")
         Answer("Yes")
         form.RandomFangameToolStripMenuItem.PerformClick()

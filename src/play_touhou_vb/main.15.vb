@@ -376,14 +376,14 @@ Partial Public Class main
         If TreeView1.SelectedNode Is Nothing = True OrElse TreeView1.SelectedNode.Text = "fan" Or ListView1.Items.Count = 0 Then
             Dim FileRandom As FileInfo
             FileRandom = GetRandomFile(".\th\fan\")
-            If MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
+            If FileRandom IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
                 Process.Start(FileRandom.FullName.ToString)
             End If
         Else
             Dim FileRandom As FileInfo
             ' Otherwise the pick comes from the selected folder, found by the node's path in the tree.
             FileRandom = GetRandomFile(".\th\" & TreeView1.SelectedNode.FullPath & "\")
-            If MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
+            If FileRandom IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
                 Process.Start(FileRandom.FullName.ToString)
             End If
         End If

@@ -398,7 +398,7 @@ Partial Public Class main
         Dim x As FileInfo = GetRandomEnumeratedFile(".\th\fan\")
         ' FileInfo.ToString gives the path as it was given, and only the name without its
         ' extension is shown in the prompt.
-        If MsgBox("Play " & Path.GetFileNameWithoutExtension(x.ToString) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If x IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(x.ToString) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' In .NET Framework, Process.Start with a file path goes through the shell, so a file
             ' that is not an executable opens with its associated program.
             Process.Start(x.FullName.ToString)

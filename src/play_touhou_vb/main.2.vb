@@ -210,9 +210,9 @@ Partial Public Class main
         Static r As New Random()
         Dim dir As New IO.DirectoryInfo(folder)
         Dim resultFiles As IO.FileInfo() = dir.GetFiles()
-        ' Next's upper bound is exclusive, so every index is valid. An empty folder still gives
-        ' index 0, and the array access throws.
-        Return resultFiles(r.Next(0, resultFiles.Count))
+        ' Next's upper bound is exclusive, so every index is valid. An empty folder gives index 0,
+        ' and ElementAtOrDefault then returns Nothing.
+        Return resultFiles.ElementAtOrDefault(r.Next(0, resultFiles.Count))
     End Function
     Public Function GetRandomEnumeratedFile(folder As String) As IO.FileInfo
         Static r As New Random()
