@@ -76,7 +76,7 @@ Partial Public Class main
         Dim Shortcut As Object = Shell.CreateShortcut(FileName)
         'Grab Target Path of Shortcut
         Dim TargetPath As Object = Shortcut.TargetPath
-        'Save Shortcut, only one that is there, so that reading a missing one does not make it
+        'Save Shortcut, only when its file is there: reading a missing shortcut must not create it
         If File.Exists(FileName) Then Shortcut.Save()
         Return TargetPath
     End Function
