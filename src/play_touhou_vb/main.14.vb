@@ -596,9 +596,8 @@ Partial Public Class main
             lvItem = New ListViewItem(GetFileNameWithoutExtension(fi.Name), fi.FullName)
 
             Dim fileIcon As System.Drawing.Icon
-            ' ExtractAssociatedIcon throws FileNotFoundException when the resolved path does not
-            ' exist, so a shortcut whose game was moved shows the shortcut's own icon.
-            fileIcon = System.Drawing.Icon.ExtractAssociatedIcon(If(File.Exists(GetTargetPath(fi.FullName)), GetTargetPath(fi.FullName), fi.FullName))
+            ' A shortcut whose game was moved shows the shortcut's own icon, so the rest is listed.
+            fileIcon = GetTargetIcon(fi.FullName)
             ' Bound (2) gives three sub-items: last-access date, the path GetTargetPath returns,
             ' and the file's own full path.
             Dim fileSubItems As ListViewItem.ListViewSubItem() = New System.Windows.Forms.ListViewItem.ListViewSubItem(2) {New ListViewItem.ListViewSubItem(lvItem, fi.LastAccessTime.ToShortDateString()), New ListViewItem.ListViewSubItem(lvItem, GetTargetPath(fi.FullName)), New ListViewItem.ListViewSubItem(lvItem, fi.FullName)}

@@ -211,7 +211,7 @@ Partial Public Class main
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
                         ' The icon comes from the shortcut's target, or from the .lnk file when the
                         ' target is gone.
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(File.FullName)), GetTargetPath(File.FullName), File.FullName))
+                        Value = GetTargetIcon(File.FullName)
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
@@ -345,7 +345,7 @@ Partial Public Class main
                     Item = Nothing
                     For Each File As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(File.FullName)), GetTargetPath(File.FullName), File.FullName))
+                        Value = GetTargetIcon(File.FullName)
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
@@ -477,7 +477,7 @@ Partial Public Class main
                     Item = Nothing
                     For Each FileEntry As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(FileEntry.Name), FileEntry.FullName)
-                        Value = System.Drawing.Icon.ExtractAssociatedIcon(If(IO.File.Exists(GetTargetPath(FileEntry.FullName)), GetTargetPath(FileEntry.FullName), FileEntry.FullName))
+                        Value = GetTargetIcon(FileEntry.FullName)
                         ' Source Is typed as object, accessing it As is Convert required
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, FileEntry.LastAccessTime.ToShortDateString)

@@ -80,6 +80,15 @@ Partial Public Class main
         If File.Exists(FileName) Then Shortcut.Save()
         Return TargetPath
     End Function
+    ''' <summary>
+    ''' The icon of a shortcut's target, or the shortcut's own icon when the target was moved or
+    ''' deleted, since ExtractAssociatedIcon throws for a missing file.
+    ''' </summary>
+    Public Function GetTargetIcon(ByVal FileName As String) As System.Drawing.Icon
+        Dim target As String = GetTargetPath(FileName)
+        If File.Exists(target) Then Return System.Drawing.Icon.ExtractAssociatedIcon(target)
+        Return System.Drawing.Icon.ExtractAssociatedIcon(FileName)
+    End Function
     Private Function GetTitle() As String
         Dim title As Uri = New Uri("http://www.launcher-updates.example/thver.html")
         Dim ts As String = ""

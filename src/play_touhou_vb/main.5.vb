@@ -73,16 +73,14 @@ Partial Public Class main
                     ' added to the image lists under that key, so this key has nothing to resolve
                     ' to.
                     fan = New ListViewItem(System.IO.Path.GetFileNameWithoutExtension(gfo.Name), gfo.FullName)
-                    ' ExtractAssociatedIcon throws if the resolved path is not an existing file, which
-                    ' would end this Load handler, so a shortcut whose game was moved shows its own
-                    ' icon.
-                    fico = Icon.ExtractAssociatedIcon(If(System.IO.File.Exists(GetTargetPath(gfo.FullName)), GetTargetPath(gfo.FullName), gfo.FullName))
+                    ' A shortcut whose game was moved shows its own icon, so this Load handler goes on.
+                    fico = GetTargetIcon(gfo.FullName)
 
                     Dim ddit2 As New ToolStripMenuItem
                     ' The menu text drops the extension, while the tag keeps the file's full path.
                     ddit2.Text = System.IO.Path.GetFileNameWithoutExtension(gfo.Name)
                     ddit2.Tag = gfo.FullName
-                    ddit2.Image = Icon.ExtractAssociatedIcon(If(System.IO.File.Exists(GetTargetPath(gfo.FullName)), GetTargetPath(gfo.FullName), gfo.FullName)).ToBitmap
+                    ddit2.Image = GetTargetIcon(gfo.FullName).ToBitmap
                     ' With no scaling, the icon bitmap is drawn at its own size instead of being
                     ' shrunk to the menu's image size.
                     ddit2.ImageScaling = ToolStripItemImageScaling.None
@@ -104,7 +102,7 @@ Partial Public Class main
                 ' to ImageList1 and ImageList2 below. The list item can only show its icon while
                 ' these keys agree.
                 fan = New ListViewItem(System.IO.Path.GetFileNameWithoutExtension(gfo.Name), gfo.FullName)
-                fico = Icon.ExtractAssociatedIcon(If(System.IO.File.Exists(GetTargetPath(gfo.FullName)), GetTargetPath(gfo.FullName), gfo.FullName))
+                fico = GetTargetIcon(gfo.FullName)
                 ' These become the columns after the name, in this order: last access date,
                 ' resolved shortcut target, and the file's own path. The date is formatted with
                 ' the current culture's short date pattern.
@@ -124,7 +122,7 @@ Partial Public Class main
                 ' The tag holds the full file path and is shared by the same click handler as the
                 ' subfolder entries.
                 ddit.Tag = gfo.FullName
-                ddit.Image = Icon.ExtractAssociatedIcon(If(System.IO.File.Exists(GetTargetPath(gfo.FullName)), GetTargetPath(gfo.FullName), gfo.FullName)).ToBitmap
+                ddit.Image = GetTargetIcon(gfo.FullName).ToBitmap
                 ddit.ImageScaling = ToolStripItemImageScaling.None
                 AddHandler ddit.Click, AddressOf FangameMenuItem_Click
                 FanGamesToolStripMenuItem.DropDownItems.Add(ddit)

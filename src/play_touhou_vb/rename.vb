@@ -44,7 +44,7 @@ Public Class rename
             For Each fi As FileInfo In dir.GetFiles()
                 lvi = New ListViewItem(Path.GetFileNameWithoutExtension(fi.Name), fi.FullName)
                 'Display the icon
-                Dim file_icon As Icon = Icon.ExtractAssociatedIcon(If(File.Exists(CStr(main.GetTargetPath(fi.FullName))), CStr(main.GetTargetPath(fi.FullName)), fi.FullName))
+                Dim file_icon As Icon = main.GetTargetIcon(fi.FullName)
                 ' Sub items follow the name column: last access date, target path, then full path,
                 ' which gives the full path index 3.
                 Dim subItems As ListViewItem.ListViewSubItem() = New ListViewItem.ListViewSubItem(2) {New ListViewItem.ListViewSubItem(lvi, fi.LastAccessTime.ToShortDateString),
