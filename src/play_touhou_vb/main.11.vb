@@ -104,9 +104,8 @@ Partial Public Class main
                 IO.Path.GetDirectoryName(shortcut) + "\th06.exe"" /L0411")
             ' All the locale-emulation items share this one batch path. WriteAllText replaces the
             ' file each time, so the last item clicked decides its contents. The th folder must
-            ' exist relative to the current working directory, or this write raises. It is written
-            ' in the OEM code page, the one the command interpreter reads a batch file in.
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            ' exist relative to the current working directory, or this write raises.
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             ' This and the sleep after Start each block the UI thread for 1000 ms, so the window
             ' is unresponsive for about two seconds per launch.
             Threading.Thread.Sleep(1000)
@@ -182,7 +181,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -273,7 +272,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th07.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -338,7 +337,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -425,7 +424,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th08.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -490,7 +489,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -577,7 +576,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th09.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -642,7 +641,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -729,7 +728,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\th10.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"
@@ -794,7 +793,7 @@ Partial Public Class main
             sb.AppendLine("cd /d """ + IO.Path.GetDirectoryName(shortcut) + """")
             sb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + _
                 IO.Path.GetDirectoryName(shortcut) + "\custom.exe"" /L0411")
-            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            IO.File.WriteAllText(".\th\apploc.bat", sb.ToString, BatchEncoding())
             Threading.Thread.Sleep(1000)
             Dim prc As New Process
             prc.StartInfo.FileName = ".\th\apploc.bat"

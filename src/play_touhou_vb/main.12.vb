@@ -96,7 +96,7 @@ Partial Public Class main
             ' All AL handlers write this one file name. Each handler runs to completion on the UI
             ' thread, so one click's write, start and delete finish before another handler can
             ' begin.
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             ' Both sleeps run on the UI thread, so the form stops responding for about two seconds
             ' per click.
@@ -197,7 +197,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -341,7 +341,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th12.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -426,7 +426,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -570,7 +570,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th13.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -656,7 +656,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -800,7 +800,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th14.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -873,7 +873,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\custom.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 
@@ -1033,7 +1033,7 @@ Partial Public Class main
             mysb.AppendLine("cd /d """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") + """")
             mysb.AppendLine("%windir%\AppPatch\AppLoc.exe """ + Replace(Path.GetDirectoryName(the_file), "%", "%%") & "\th15.exe"" /L0411")
 
-            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", mysb.ToString(), BatchEncoding())
 
             System.Threading.Thread.Sleep(1000)
 

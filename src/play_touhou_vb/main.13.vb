@@ -64,7 +64,7 @@ Partial Public Class main
             ' All locale-emulation handlers write and delete this same relative file. A second
             ' such click during the two pauses overwrites or deletes the batch the first one is
             ' still using.
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), BatchEncoding())
             ' Both pauses run on the UI thread, so the form stops responding for about two seconds
             ' per launch.
             Thread.Sleep(1000)
@@ -142,7 +142,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th075.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -196,7 +196,7 @@ Partial Public Class main
             ac_cfg.AppendLine("@echo off")
             ac_cfg.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_cfg.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\config.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -247,7 +247,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th105.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -310,7 +310,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th123.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -373,7 +373,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th135.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -436,7 +436,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th145.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -499,7 +499,7 @@ Partial Public Class main
             ac_run.AppendLine("@echo off")
             ac_run.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_run.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\th095.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_run.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"
@@ -546,7 +546,7 @@ Partial Public Class main
             ac_cfg.AppendLine("@echo off")
             ac_cfg.AppendLine("cd /d """ & Path.GetDirectoryName(lnk) & """")
             ac_cfg.AppendLine("%windir%\AppPatch\AppLoc.exe """ & Path.GetDirectoryName(lnk) & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", ac_cfg.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             p = New Process
             p.StartInfo.FileName = ".\th\apploc.bat"

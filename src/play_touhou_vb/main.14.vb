@@ -29,7 +29,7 @@ Partial Public Class main
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & System.IO.Path.GetDirectoryName(strFilePath).Replace("%", "%%") & "\th125.exe"" /L0411")
             ' The batch name is the same for every AppLocale menu item and is relative to the
             ' current directory, so all of them write, run and delete the same .\th\apploc.bat.
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -85,7 +85,7 @@ Partial Public Class main
             batString.AppendLine("@echo off")
             batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -165,7 +165,7 @@ Partial Public Class main
             batString.AppendLine("@echo off")
             batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th128.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -215,7 +215,7 @@ Partial Public Class main
             batString.AppendLine("@echo off")
             batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -290,7 +290,7 @@ Partial Public Class main
             batString.AppendLine("@echo off")
             batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\th143.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             System.Threading.Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
@@ -340,7 +340,7 @@ Partial Public Class main
             batString.AppendLine("@echo off")
             batString.AppendLine("cd /d """ & GetDirectoryName(strFilePath).Replace("%", "%%") & """")
             batString.AppendLine("%windir%\AppPatch\AppLoc.exe """ & GetDirectoryName(strFilePath).Replace("%", "%%") & "\custom.exe"" /L0411")
-            File.WriteAllText(".\th\apploc.bat", batString.ToString(), System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage))
+            File.WriteAllText(".\th\apploc.bat", batString.ToString(), BatchEncoding())
             Thread.Sleep(1000)
             Dim procAppLoc As New Process()
             procAppLoc.StartInfo.FileName = ".\th\apploc.bat"
