@@ -349,6 +349,7 @@ Partial Public Class main
             chkIN.ForeColor = Color.White
             chkSA.ForeColor = Color.White
             chkDDC.ForeColor = Color.White
+            chkLoLK.ForeColor = Color.White
             chkSoku.ForeColor = Color.White
             chkGFW.ForeColor = Color.White
             chkULIL.ForeColor = Color.White
@@ -373,6 +374,7 @@ Partial Public Class main
                 chkIN.ForeColor = Color.Black
                 chkSA.ForeColor = Color.Black
                 chkDDC.ForeColor = Color.Black
+                chkLoLK.ForeColor = Color.Black
                 chkSoku.ForeColor = Color.Black
                 chkGFW.ForeColor = Color.Black
                 chkULIL.ForeColor = Color.Black
@@ -388,6 +390,7 @@ Partial Public Class main
                 chkIN.ForeColor = Color.Transparent
                 chkSA.ForeColor = Color.Transparent
                 chkDDC.ForeColor = Color.Transparent
+                chkLoLK.ForeColor = Color.Transparent
                 chkSoku.ForeColor = Color.Transparent
                 chkGFW.ForeColor = Color.Transparent
                 chkULIL.ForeColor = Color.Transparent

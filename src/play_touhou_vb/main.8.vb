@@ -519,6 +519,7 @@ Partial Public Class main
             chkIN.ForeColor = Color.White
             chkSA.ForeColor = Color.White
             chkDDC.ForeColor = Color.White
+            chkLoLK.ForeColor = Color.White
             chkSoku.ForeColor = Color.White
             chkGFW.ForeColor = Color.White
             chkULIL.ForeColor = Color.White
