@@ -84,17 +84,17 @@ Partial Public Class main
     ''' The icon of a shortcut's target, or the shortcut's own icon when the target was moved or
     ''' deleted, since ExtractAssociatedIcon throws for a missing file.
     ''' </summary>
+    Public Function GetTargetIcon(ByVal FileName As String) As System.Drawing.Icon
+        Dim target As String = GetTargetPath(FileName)
+        If File.Exists(target) Then Return System.Drawing.Icon.ExtractAssociatedIcon(target)
+        Return System.Drawing.Icon.ExtractAssociatedIcon(FileName)
+    End Function
     ''' <summary>
     ''' The OEM code page, the one the command interpreter reads .\th\apploc.bat in, so that a game
     ''' folder with letters outside ASCII reaches AppLoc as it is.
     ''' </summary>
     Private Function BatchEncoding() As System.Text.Encoding
         Return System.Text.Encoding.GetEncoding(System.Globalization.CultureInfo.CurrentCulture.TextInfo.OEMCodePage)
-    End Function
-    Public Function GetTargetIcon(ByVal FileName As String) As System.Drawing.Icon
-        Dim target As String = GetTargetPath(FileName)
-        If File.Exists(target) Then Return System.Drawing.Icon.ExtractAssociatedIcon(target)
-        Return System.Drawing.Icon.ExtractAssociatedIcon(FileName)
     End Function
     Private Function GetTitle() As String
         Dim title As Uri = New Uri("http://www.launcher-updates.example/thver.html")
