@@ -68,6 +68,14 @@ Public Module Helpers
         Return IO.File.ReadAllLines(RunLog)
     End Function
 
+    ''' <summary>Lets the window manager and the started programs act until the condition holds.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(5)
+        While Not condition() AndAlso Now < until
+            Application.DoEvents()
+        End While
+    End Sub
+
     ''' <summary>
     ''' Removes the shortcuts, the games and their records of an earlier test, and turns the update check
     ''' off, as a user who turned it off, so that the next start asks nothing.

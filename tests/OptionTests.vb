@@ -32,14 +32,6 @@ Public Class OptionTests
         Return form
     End Function
 
-    ''' <summary>Lets the window manager act on the window until the condition holds.</summary>
-    Private Shared Sub WaitFor(condition As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(5)
-        While Not condition() AndAlso Now < until
-            Application.DoEvents()
-        End While
-    End Sub
-
     Private Shared Function Pixel(image As Image) As Color
         Return DirectCast(image, Bitmap).GetPixel(0, 0)
     End Function

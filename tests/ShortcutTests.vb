@@ -73,10 +73,7 @@ Public Class ShortcutTests
         Dim form = Launcher.Show()
         Press(form.btnFolder)
         Dim log As String = InFolder("explorer.log")
-        Dim until As Date = Now.AddSeconds(5)
-        While Not File.Exists(log) AndAlso Now < until
-            Threading.Thread.Sleep(50)
-        End While
+        WaitFor(Function() File.Exists(log))
         Assert.That(File.ReadAllText(log).Trim(), [Is].EqualTo(".\th\"))
     End Sub
 End Class
