@@ -60,7 +60,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub fuck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.TabIndexChanged
+    Private Sub TabControl1_TabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.TabIndexChanged
         WebBrowser1.Navigate("http://updates.example/thver.html")
         WebBrowser1.Refresh(WebBrowserRefreshOption.Completely)
         ' Any non-empty title other than "1.12" counts as an update.
