@@ -29,7 +29,7 @@ Partial Public Class main
         IO.File.Delete(".\th\apploc.bat")
     End Sub
 
-    Private Sub mnuCustomEoSD_Click( _
+    Private Sub mnuEoSDCustom_Click( _
         ByVal sender As System.Object, _
         ByVal e As System.EventArgs) _
         Handles mnuEoSDCustom.Click
@@ -124,7 +124,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub mnuEoSDBEN_Click( _
+    Private Sub mnuEoSDEN_Click( _
         ByVal sender As System.Object, ByVal e As System.EventArgs _
         ) Handles mnuEoSDEN.Click
 

@@ -287,7 +287,7 @@ Partial Public Class main
     ''' <summary>
     ''' As with th11, replays are read from the install folder.
     ''' </summary>
-    Private Sub mnuuUFOrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUFOrpy.Click
+    Private Sub mnuUFOrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUFOrpy.Click
 
         Dim the_file As String = GetTargetPath(".\th\th12.lnk")
 

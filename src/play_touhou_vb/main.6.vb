@@ -26,7 +26,7 @@ Partial Public Class main
     ''' Bound to SelectionChangeCommitted, so it runs only on a user's choice, not when code sets
     ''' the selection.
     ''' </summary>
-    Private Sub cmbLang_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbLang.SelectionChangeCommitted
+    Private Sub cmbLang_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles cmbLang.SelectionChangeCommitted
         If cmbLang.SelectedItem = "English" Then
             My.Application.ChangeCulture("en")
             My.Application.ChangeUICulture("en")

@@ -14,7 +14,7 @@ Public Class rename_folder
     ''' A tree node must be selected before this form opens. Selecting the "fan" node only shows a
     ''' warning here, and the form still opens.
     ''' </summary>
-    Private Sub rename_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rename_folder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Display current folder name
         txtRename.Text = main.TreeView1.SelectedNode.Text
         'Error trapping
