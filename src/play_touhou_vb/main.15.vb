@@ -46,8 +46,7 @@ Partial Public Class main
         'Double clicking on items in the listview
         If ListView1.SelectedItems.Count > 0 Then
             For Each item As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = item
-                System.Diagnostics.Process.Start(itm.SubItems(3).Text)
+                System.Diagnostics.Process.Start(item.SubItems(3).Text)
             Next
 
             'auto-close (default: off)
@@ -100,7 +99,7 @@ Partial Public Class main
         Next
     End Sub
 
-    Private Sub ListView1_MouseDown(ByVal ByValsender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
+    Private Sub ListView1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown
         ' Only a right click syncs the context menu checks with the saved settings, so exactly one
         ' view item is ticked. If the saved sort is neither Ascending nor Descending, both sort
         ' items keep their previous state.
@@ -199,7 +198,7 @@ Partial Public Class main
 
                     ListView1.Items.Clear()
                     Dim Item As ListViewItem
-                    Dim Value As System.Drawing.Icon
+                    Dim fileIcon As System.Drawing.Icon
                     Dim s As TreeNode
                     Dim d As DirectoryInfo
                     s = TreeView1.SelectedNode
@@ -211,18 +210,16 @@ Partial Public Class main
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
                         ' The icon comes from the shortcut's target, or from the .lnk file when the
                         ' target is gone.
-                        Value = GetTargetIcon(File.FullName)
-                        ' Source Is typed as object, accessing it As is Convert required
+                        fileIcon = GetTargetIcon(File.FullName)
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
                         subItems(1) = New ListViewItem.ListViewSubItem(Item, GetTargetPath(File.FullName))
                         subItems(2) = New ListViewItem.ListViewSubItem(Item, File.FullName)
-                        Dim lvs As ListViewItem.ListViewSubItem() = subItems
                         ' Both image lists get the icon under the shortcut's full path, the same
                         ' key the item was created with.
-                        ImageList1.Images.Add(File.FullName, Value)
-                        ImageList2.Images.Add(File.FullName, Value)
-                        Item.SubItems.AddRange(lvs)
+                        ImageList1.Images.Add(File.FullName, fileIcon)
+                        ImageList2.Images.Add(File.FullName, fileIcon)
+                        Item.SubItems.AddRange(subItems)
                         ' After the loop, Tag holds the path of the last file listed.
                         ListView1.Tag = File.FullName
                         ListView1.Items.Add(Item)
@@ -285,10 +282,9 @@ Partial Public Class main
         ' open target folder 
         If ListView1.SelectedItems.Count > 0 Then
             For Each item As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = item
                 ' This opens the folder containing the shortcut's target, not the folder holding
                 ' the .lnk.
-                System.Diagnostics.Process.Start(Path.GetDirectoryName(GetTargetPath(itm.SubItems(3).Text)))
+                System.Diagnostics.Process.Start(Path.GetDirectoryName(GetTargetPath(item.SubItems(3).Text)))
             Next
         Else
             ' With nothing selected, the relative root folder of the shortcuts is opened.
@@ -304,17 +300,16 @@ Partial Public Class main
             'select all items to run
             If ListView1.SelectedItems.Count > 0 Then
                 For Each item As ListViewItem In ListView1.SelectedItems
-                    Dim itm As ListViewItem = item
 
                     'now execute!
-                    Dim Ys As New Process
-                    Ys.StartInfo.FileName = "C:\Windows\AppPatch\AppLoc.exe"
+                    Dim appLoc As New Process
+                    appLoc.StartInfo.FileName = "C:\Windows\AppPatch\AppLoc.exe"
                     ' The path is quoted so spaces keep it as one argument, and /L0411 selects the
                     ' Japanese locale. Example: "C:\x\th\fan\Game.lnk" /L0411.
-                    Ys.StartInfo.Arguments = """" & itm.SubItems(3).Text & """ /L0411"
+                    appLoc.StartInfo.Arguments = """" & item.SubItems(3).Text & """ /L0411"
                     ' AppLoc is started from its own folder.
-                    Ys.StartInfo.WorkingDirectory = "C:\Windows\AppPatch"
-                    Ys.Start()
+                    appLoc.StartInfo.WorkingDirectory = "C:\Windows\AppPatch"
+                    appLoc.Start()
 
                 Next
             End If
@@ -326,16 +321,15 @@ Partial Public Class main
     Private Sub DeleteToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         If ListView1.SelectedItems.Count > 0 Then
             For Each selectedItem As ListViewItem In ListView1.SelectedItems
-                Dim itm As ListViewItem = selectedItem
                 ' SubItems(0) is the name without extension that the user sees in the list.
-                If MsgBox("Delete " & itm.SubItems(0).Text & "?", vbYesNo) = vbYes Then
+                If MsgBox("Delete " & selectedItem.SubItems(0).Text & "?", vbYesNo) = vbYes Then
                     ' Only the .lnk shortcut is deleted. The game it points to is left in place.
-                    File.Delete(itm.SubItems(3).Text)
+                    File.Delete(selectedItem.SubItems(3).Text)
 
                     ' Reload
                     ListView1.Items.Clear()
                     Dim Item As ListViewItem
-                    Dim Value As System.Drawing.Icon
+                    Dim fileIcon As System.Drawing.Icon
                     Dim s As TreeNode
                     Dim d As DirectoryInfo
                     s = TreeView1.SelectedNode
@@ -345,16 +339,14 @@ Partial Public Class main
                     Item = Nothing
                     For Each File As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(File.Name), File.FullName)
-                        Value = GetTargetIcon(File.FullName)
-                        ' Source Is typed as object, accessing it As is Convert required
+                        fileIcon = GetTargetIcon(File.FullName)
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, File.LastAccessTime.ToShortDateString)
                         subItems(1) = New ListViewItem.ListViewSubItem(Item, GetTargetPath(File.FullName))
                         subItems(2) = New ListViewItem.ListViewSubItem(Item, File.FullName)
-                        Dim lvs As ListViewItem.ListViewSubItem() = subItems
-                        ImageList1.Images.Add(File.FullName, Value)
-                        ImageList2.Images.Add(File.FullName, Value)
-                        Item.SubItems.AddRange(lvs)
+                        ImageList1.Images.Add(File.FullName, fileIcon)
+                        ImageList2.Images.Add(File.FullName, fileIcon)
+                        Item.SubItems.AddRange(subItems)
                         ListView1.Tag = File.FullName
                         ListView1.Items.Add(Item)
                     Next
@@ -469,7 +461,7 @@ Partial Public Class main
                     ' shows everything in the folder.
                     ListView1.Items.Clear()
                     Dim Item As ListViewItem
-                    Dim Value As System.Drawing.Icon
+                    Dim fileIcon As System.Drawing.Icon
                     Dim s As TreeNode
                     Dim d As DirectoryInfo
                     s = TreeView1.SelectedNode
@@ -477,16 +469,14 @@ Partial Public Class main
                     Item = Nothing
                     For Each FileEntry As IO.FileInfo In d.GetFiles()
                         Item = New ListViewItem(Path.GetFileNameWithoutExtension(FileEntry.Name), FileEntry.FullName)
-                        Value = GetTargetIcon(FileEntry.FullName)
-                        ' Source Is typed as object, accessing it As is Convert required
+                        fileIcon = GetTargetIcon(FileEntry.FullName)
                         Dim subItems(2) As ListViewItem.ListViewSubItem
                         subItems(0) = New ListViewItem.ListViewSubItem(Item, FileEntry.LastAccessTime.ToShortDateString)
                         subItems(1) = New ListViewItem.ListViewSubItem(Item, GetTargetPath(FileEntry.FullName))
                         subItems(2) = New ListViewItem.ListViewSubItem(Item, FileEntry.FullName)
-                        Dim lvs As ListViewItem.ListViewSubItem() = subItems
-                        ImageList1.Images.Add(FileEntry.FullName, Value)
-                        ImageList2.Images.Add(FileEntry.FullName, Value)
-                        Item.SubItems.AddRange(lvs)
+                        ImageList1.Images.Add(FileEntry.FullName, fileIcon)
+                        ImageList2.Images.Add(FileEntry.FullName, fileIcon)
+                        Item.SubItems.AddRange(subItems)
                         ListView1.Tag = FileEntry.FullName
                         ListView1.Items.Add(Item)
                     Next
