@@ -148,10 +148,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th128.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\th128.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th128.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procGFW As New Process()
+            procGFW.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th128.exe"
+            procGFW.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procGFW.Start()
         Else
             MsgBox("th128.exe not found")
         End If
@@ -183,10 +183,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th128.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\th128e.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th128e.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procGFW As New Process()
+            procGFW.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th128e.exe"
+            procGFW.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procGFW.Start()
         Else
             MsgBox("th128e.exe not found")
         End If
@@ -198,10 +198,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th128.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\custom.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\custom.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procGFW As New Process()
+            procGFW.StartInfo.FileName = GetDirectoryName(strFilePath) & "\custom.exe"
+            procGFW.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procGFW.Start()
         Else
             MsgBox("custom.exe not found")
         End If
@@ -273,10 +273,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th143.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\th143.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th143.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procISC As New Process()
+            procISC.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th143.exe"
+            procISC.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procISC.Start()
         Else
             MsgBox("th143.exe not found")
         End If
@@ -308,10 +308,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th143.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\th143e.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th143e.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procISC As New Process()
+            procISC.StartInfo.FileName = GetDirectoryName(strFilePath) & "\th143e.exe"
+            procISC.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procISC.Start()
         Else
             MsgBox("th143e.exe not found")
         End If
@@ -323,10 +323,10 @@ Partial Public Class main
         Dim strFilePath As String
         strFilePath = GetTargetPath(".\th\th143.lnk")
         If File.Exists(GetDirectoryName(strFilePath) & "\custom.exe") Then
-            Dim procDS As New Process()
-            procDS.StartInfo.FileName = GetDirectoryName(strFilePath) & "\custom.exe"
-            procDS.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
-            procDS.Start()
+            Dim procISC As New Process()
+            procISC.StartInfo.FileName = GetDirectoryName(strFilePath) & "\custom.exe"
+            procISC.StartInfo.WorkingDirectory = System.IO.Path.GetDirectoryName(strFilePath)
+            procISC.Start()
         Else
             MsgBox("custom.exe not found")
         End If
