@@ -376,7 +376,7 @@ Partial Public Class main
             My.Settings.td, My.Settings.ddc, My.Settings.iamp, My.Settings.swr, My.Settings.soku, My.Settings.hm,
             My.Settings.stb, My.Settings.ds, My.Settings.gfw, My.Settings.isc, My.Settings.ulil, My.Settings.lolk
             }.All(Function(state) state = CheckState.Unchecked) Then Exit Sub
-        If randomNum.ToString() = "1" Then
+        If randomNum = 1 Then
             ' Any state other than Unchecked counts as enabled, so Indeterminate also allows the
             ' game. A disabled pick draws again by calling this handler recursively with Nothing
             ' arguments.
@@ -386,112 +386,112 @@ Partial Public Class main
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "2" Then
+        ElseIf randomNum = 2 Then
             If My.Settings.soew <> CheckState.Unchecked Then
                 btnSoEW_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "3" Then
+        ElseIf randomNum = 3 Then
             If My.Settings.podd <> CheckState.Unchecked Then
                 btnPoDD_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "4" Then
+        ElseIf randomNum = 4 Then
             If My.Settings.lls <> CheckState.Unchecked Then
                 btnLLS_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "5" Then
+        ElseIf randomNum = 5 Then
             If My.Settings.ms <> CheckState.Unchecked Then
                 btnMS_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "6" Then
+        ElseIf randomNum = 6 Then
             If My.Settings.eosd <> CheckState.Unchecked Then
                 btnEoSD_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "7" Then
+        ElseIf randomNum = 7 Then
             If My.Settings.pcb <> CheckState.Unchecked Then
                 btnPCB_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "8" Then
+        ElseIf randomNum = 8 Then
             If My.Settings._in <> CheckState.Unchecked Then
                 btnIN_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "9" Then
+        ElseIf randomNum = 9 Then
             If My.Settings.pofv <> CheckState.Unchecked Then
                 btnPoFV_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "10" Then
+        ElseIf randomNum = 10 Then
             If My.Settings.mof <> CheckState.Unchecked Then
                 btnMoF_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "11" Then
+        ElseIf randomNum = 11 Then
             If My.Settings.sa <> CheckState.Unchecked Then
                 btnSA_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "12" Then
+        ElseIf randomNum = 12 Then
             If My.Settings.ufo <> CheckState.Unchecked Then
                 btnUFO_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "13" Then
+        ElseIf randomNum = 13 Then
             If My.Settings.td <> CheckState.Unchecked Then
                 btnTD_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "14" Then
+        ElseIf randomNum = 14 Then
             If My.Settings.ddc <> CheckState.Unchecked Then
                 btnDDC_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "15" Then
+        ElseIf randomNum = 15 Then
             If My.Settings.iamp <> CheckState.Unchecked Then
                 btnIaMP_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "16" Then
+        ElseIf randomNum = 16 Then
             If My.Settings.swr <> CheckState.Unchecked Then
                 btnSWR_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "17" Then
+        ElseIf randomNum = 17 Then
             ' Each number pairs one setting with one button. Here the soku setting gates btnUNL,
             ' so keep each setting and its button together if the numbering is changed.
             If My.Settings.soku <> CheckState.Unchecked Then
@@ -500,49 +500,49 @@ Partial Public Class main
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "18" Then
+        ElseIf randomNum = 18 Then
             If My.Settings.hm <> CheckState.Unchecked Then
                 btnHM_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "19" Then
+        ElseIf randomNum = 19 Then
             If My.Settings.stb <> CheckState.Unchecked Then
                 btnStB_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "20" Then
+        ElseIf randomNum = 20 Then
             If My.Settings.ds <> CheckState.Unchecked Then
                 btnDS_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "21" Then
+        ElseIf randomNum = 21 Then
             If My.Settings.gfw <> CheckState.Unchecked Then
                 btnGFW_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "22" Then
+        ElseIf randomNum = 22 Then
             If My.Settings.isc <> CheckState.Unchecked Then
                 btnISC_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "23" Then
+        ElseIf randomNum = 23 Then
             If My.Settings.ulil <> CheckState.Unchecked Then
                 btnULIL_Click(Nothing, Nothing)
             Else
                 btnPC98_Click(Nothing, Nothing)
             End If
 
-        ElseIf randomNum.ToString() = "24" Then
+        ElseIf randomNum = 24 Then
             If My.Settings.lolk <> CheckState.Unchecked Then
                 btnLoLK_Click(Nothing, Nothing)
             Else
