@@ -50,25 +50,22 @@ Partial Public Class main
             ListView1.LargeImageList = ImageList2
             ListView1.SmallImageList = ImageList2
             Dim fgm As New IO.DirectoryInfo(".\th\fan\")
-            Dim fgm2 As IO.DirectoryInfo = fgm
             Dim gfo As IO.FileInfo
-            Dim gfa() As IO.FileInfo = fgm.GetFiles
             Dim fico As Icon
             Dim fan As ListViewItem = Nothing
 
             'Adds fangames stored in subdirectories
-            For Each adef As String In System.IO.Directory.GetDirectories(".\th\fan\")
+            For Each folderPath As String In System.IO.Directory.GetDirectories(".\th\fan\")
                 ' This item is replaced for every file below before it is ever used.
-                fan = New ListViewItem(adef)
+                fan = New ListViewItem(folderPath)
                 Dim fgmdir As New ToolStripMenuItem
-                fgmdir.Text = adef
+                fgmdir.Text = folderPath
                 FanGamesToolStripMenuItem.DropDownItems.Add(fgmdir)
 
-                Dim fgm98 As New IO.DirectoryInfo(adef)
-                Dim fgm2d As IO.DirectoryInfo = fgm98
+                Dim subFolder As New IO.DirectoryInfo(folderPath)
                 ' Only files lying directly in each subfolder are picked up; deeper folders are
                 ' not searched.
-                For Each gfo In fgm2d.GetFiles
+                For Each gfo In subFolder.GetFiles
                     ' The second argument is the image key. Files found in subfolders are never
                     ' added to the image lists under that key, so this key has nothing to resolve
                     ' to.
@@ -97,7 +94,7 @@ Partial Public Class main
             Next
 
             'Adds fangames in the fan directory
-            For Each gfo In fgm2.GetFiles
+            For Each gfo In fgm.GetFiles
                 ' The image key is the file's full path, the same key used when the icon is added
                 ' to ImageList1 and ImageList2 below. The list item can only show its icon while
                 ' these keys agree.
