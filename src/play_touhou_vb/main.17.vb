@@ -531,8 +531,6 @@ Partial Public Class main
     ''' </summary>
     Private Sub MyTabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged, TabControl2.SelectedIndexChanged
 
-        Dim index As Integer = TabControl2.SelectedIndex
-        Dim current As TabPage = TabControl2.SelectedTab
         If TabControl1.SelectedTab Is TabPage7 And TabControl2.SelectedTab Is TabPage8 Then
             WebBrowser2.Focus()
             ' The page is loaded only when the current address is off that site, so pages opened
