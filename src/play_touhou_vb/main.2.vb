@@ -256,7 +256,7 @@ Partial Public Class main
         If File.Exists(".\README.txt") Then
             Process.Start(".\README.txt")
         Else
-            MsgBox("HEY IDIOT, YOU DELETED THE README." & Chr(13) & Chr(10) & "REDOWNLOAD IT.")
+            MsgBox("HEY IDIOT, YOU DELETED THE README." & vbCrLf & "REDOWNLOAD IT.")
         End If
     End Sub
     Private Sub btnHRtP_Click(sender As Object, e As EventArgs) Handles btnHRtP.Click
