@@ -928,11 +928,11 @@ Partial Public Class main
     Private Sub mnuLoLKrpy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoLKrpy.Click
 
 
-        Dim myFile As Boolean
+        Dim folderExists As Boolean
 
-        myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15\replay")
+        folderExists = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15\replay")
 
-        If myFile Then
+        If folderExists Then
 
             System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15\replay")
 
@@ -940,9 +940,9 @@ Partial Public Class main
 
             ' This is reached only when th15 is absent. If th15tr is also absent, the message box
             ' is the only outcome.
-            myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr\replay")
+            folderExists = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr\replay")
 
-            If myFile Then
+            If folderExists Then
 
                 System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr\replay")
 
@@ -963,19 +963,19 @@ Partial Public Class main
     ''' </summary>
     Private Sub mnuLoLKAppData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoLKAppData.Click
 
-        Dim myFile As Boolean
+        Dim folderExists As Boolean
 
-        myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15")
+        folderExists = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15")
 
-        If myFile Then
+        If folderExists Then
 
             System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15")
 
         Else
 
-            myFile = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr")
+            folderExists = Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr")
 
-            If myFile Then
+            If folderExists Then
 
                 System.Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\ShanghaiAlice\th15tr")
 
