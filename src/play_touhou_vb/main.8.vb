@@ -15,9 +15,9 @@ Partial Public Class main
         If cmbTheme.SelectedItem = "Dark" Or cmbTheme.SelectedItem = "黒い" Then
             ' Looping over TabPages covers every page, including pages added later, without naming
             ' each one.
-            For Each col As TabPage In TabControl1.TabPages
-                col.BackColor = Color.FromArgb(66, 66, 66)
-                col.ForeColor = Color.FromArgb(255, 255, 255)
+            For Each page As TabPage In TabControl1.TabPages
+                page.BackColor = Color.FromArgb(66, 66, 66)
+                page.ForeColor = Color.FromArgb(255, 255, 255)
             Next
             ' Group boxes are transparent in every theme so the tab page colour and any character
             ' image show through them.
@@ -167,9 +167,9 @@ Partial Public Class main
         ' Each block is a separate If rather than ElseIf. This works because the theme strings are
         ' distinct, so at most one block runs.
         If cmbTheme.SelectedItem = "Light" Or cmbTheme.SelectedItem = "白い" Then
-            For Each col As TabPage In TabControl1.TabPages
-                col.BackColor = Color.White
-                col.ForeColor = Color.Black
+            For Each page As TabPage In TabControl1.TabPages
+                page.BackColor = Color.White
+                page.ForeColor = Color.Black
             Next
             GroupBox1.BackColor = Color.Transparent
             GroupBox2.BackColor = Color.Transparent
@@ -301,11 +301,11 @@ Partial Public Class main
         ' Grey differs from Light only in the tab page colour, which follows the system control
         ' colour. Fields, lists and combo boxes stay white on black as in Light.
         If cmbTheme.SelectedItem = "Grey" Or cmbTheme.SelectedItem = "灰色" Then
-            For Each col As TabPage In TabControl1.TabPages
+            For Each page As TabPage In TabControl1.TabPages
                 ' SystemColors.Control follows the Windows colour scheme, so this shade is not
                 ' fixed.
-                col.BackColor = SystemColors.Control
-                col.ForeColor = Color.Black
+                page.BackColor = SystemColors.Control
+                page.ForeColor = Color.Black
             Next
             GroupBox1.BackColor = Color.Transparent
             GroupBox2.BackColor = Color.Transparent
@@ -501,11 +501,11 @@ Partial Public Class main
         If cmbChar.SelectedItem = "Utsuho Reiuji" Or cmbChar.SelectedItem = "霊烏路 空" Then
             ' A missing picture leaves the pages as they are, so the theme is still saved below.
             If File.Exists(".\th\char\thl_utsuho.png") Then
-                For Each col As TabPage In TabControl1.TabPages
+                For Each page As TabPage In TabControl1.TabPages
                     ' Each tab page gets its own Bitmap, so the file is read once per page. The
                     ' MemoryStream is left open because a Bitmap built from a stream needs that
                     ' stream for as long as the image is used.
-                    col.BackgroundImage = New System.Drawing.Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
+                    page.BackgroundImage = New System.Drawing.Bitmap(New MemoryStream(New Net.WebClient().DownloadData(".\th\char\thl_utsuho.png")))
                 Next
             End If
             ' The same boxes turn white as when the character is chosen (cmbChar).
