@@ -369,14 +369,14 @@ Partial Public Class main
             Dim FileRandom As FileInfo
             FileRandom = GetRandomFile(".\th\fan\")
             If FileRandom IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
-                Process.Start(FileRandom.FullName.ToString)
+                Process.Start(FileRandom.FullName)
             End If
         Else
             Dim FileRandom As FileInfo
             ' Otherwise the pick comes from the selected folder, found by the node's path in the tree.
             FileRandom = GetRandomFile(".\th\" & TreeView1.SelectedNode.FullPath & "\")
             If FileRandom IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", vbYesNo) = vbYes Then
-                Process.Start(FileRandom.FullName.ToString)
+                Process.Start(FileRandom.FullName)
             End If
         End If
     End Sub

@@ -395,13 +395,13 @@ Partial Public Class main
 
     Private Sub RandomGameToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RandomGameToolStripMenuItem1.Click
         ' The folder is relative to the current working directory, like the image paths.
-        Dim x As FileInfo = GetRandomEnumeratedFile(".\th\fan\")
+        Dim FileRandom As FileInfo = GetRandomEnumeratedFile(".\th\fan\")
         ' FileInfo.ToString gives the path as it was given, and only the name without its
         ' extension is shown in the prompt.
-        If x IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(x.ToString) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+        If FileRandom IsNot Nothing AndAlso MsgBox("Play " & Path.GetFileNameWithoutExtension(FileRandom.ToString) & "?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' In .NET Framework, Process.Start with a file path goes through the shell, so a file
             ' that is not an executable opens with its associated program.
-            Process.Start(x.FullName.ToString)
+            Process.Start(FileRandom.FullName)
         End If
     End Sub
 
