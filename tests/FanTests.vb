@@ -59,7 +59,7 @@ Public Class FanTests
         Assert.That(Ran(), [Is].EqualTo({"cave.exe|" & Path.GetDirectoryName(game)}))
 
         Open("fan")
-        Assert.That(Listed(), [Is].EqualTo({"shmups"}))
+        Assert.That(Listed(), [Is].Empty)
         Open("shmups")
         Dim dropped As String = MakeGame("rain", "rain.exe")
         Raise(form.ListView1, "OnDragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {dropped}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))

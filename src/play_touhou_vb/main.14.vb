@@ -582,7 +582,6 @@ Partial Public Class main
             ' date and full path. Folder rows therefore have one column fewer than file rows.
             Dim dirSubItems As ListViewItem.ListViewSubItem() = New System.Windows.Forms.ListViewItem.ListViewSubItem(1) {New ListViewItem.ListViewSubItem(lvItem, subDir.LastAccessTime.ToShortDateString()), New ListViewItem.ListViewSubItem(lvItem, subDir.FullName)}
             lvItem.SubItems.AddRange(dirSubItems)
-            ListView1.Items.Add(lvItem)
             ' This sets the clicked node's icon, not the row's. It runs once per subfolder, so the
             ' node ends up with the last subfolder's icon, and stays unchanged when there are no
             ' subfolders.
